@@ -1,0 +1,7 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+#Region "Controls"
+
+#End Region
+End Class
