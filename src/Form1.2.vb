@@ -22,14 +22,13 @@ Partial Public Class Form1
     Private Shared mut2 As New Mutex()
     Private Shared mut3 As New Mutex()
     ''' <summary>
-    ''' Arrays are declared by upper bound: this one holds 8 bytes and the next one holds 10.
+    ''' Arrays are declared by upper bound: this one and the next one each hold 10 bytes.
     ''' </summary>
-    Dim bByte(7) As Byte
+    Dim bByte(9) As Byte
     Dim bByte1(9) As Byte
     Dim count As Integer = 0
     Dim returned_count As Integer = 0
     Dim thread_number(20) As Integer
-    Dim servers_array(3)
     ''' <summary>
     ''' An upper bound of 9999 gives 10000 entries. Any index of 10000 or more throws
     ''' IndexOutOfRangeException.
@@ -50,7 +49,6 @@ Partial Public Class Form1
     ''' With no element type the cells are Object, and the bounds give 2 rows by 13 columns.
     ''' </summary>
     Dim full_server_array(1, 12)
-    Dim full_search_server_array(0)
 
     Dim procedure_running As String = ""
     Dim list_requested As String = ""

@@ -1,0 +1,126 @@
+Imports System.IO
+Imports System.Threading
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' While a scan runs only Stop is available; the list's own buttons wait for the last worker.
+    ''' </summary>
+    Private Sub disable_all_buttons()
+        Launch.Enabled = False
+        refresh_list.Enabled = False
+        refresh_selected.Enabled = False
+        busy_redial.Enabled = False
+        stop_button.Enabled = True
+    End Sub
+
+    Private Sub enable_all_buttons()
+        Launch.Enabled = True
+        refresh_list.Enabled = True
+        refresh_selected.Enabled = True
+        busy_redial.Enabled = True
+        stop_button.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Builds array_of_servers from the list that list_requested names ("a" all, "p" populated,
+    ''' "b" full, "f" favourites), clears the list and starts the query workers on it.
+    ''' </summary>
+    Sub ScanSub()
+        Dim list_of_servers As String
+        Dim server_count As Integer = 0
+
+        scanning_status.Text = "Retrieving Server List"
+        ReDim array_of_servers(9999)
+
+        If list_requested = "f" Then
+            For Each favourite As String In favs_array
+                If favourite <> "" Then
+                    array_of_servers(server_count) = favourite
+                    server_count = server_count + 1
+                End If
+            Next
+        Else
+            Dim command_line As String = " -N battlefield2 -o 1"
+            If list_requested = "p" Then command_line = command_line & " -f " & Chr(34) & "(numplayers > 0)" & Chr(34)
+            If list_requested = "b" Then command_line = command_line & " -f " & Chr(34) & "(numplayers = maxplayers)" & Chr(34)
+
+            ' Run in the application folder and wait, so battlefield2.gsl is complete when read.
+            ChDir(application_path)
+            Shell(application_path & "gslist.exe" & command_line, AppWinStyle.Hide, True)
+
+            Dim gsl_reader As New StreamReader(application_path & "battlefield2.gsl")
+            list_of_servers = gsl_reader.ReadLine()
+            Do Until list_of_servers Is Nothing
+                If list_of_servers <> "" Then
+                    array_of_servers(server_count) = list_of_servers
+                    server_count = server_count + 1
+                End If
+                list_of_servers = gsl_reader.ReadLine()
+            Loop
+            gsl_reader.Close()
+        End If
+
+        ' Keeps count+1 slots with the last one empty, matching the loop bound in ReceiveMessages.
+        ReDim Preserve array_of_servers(server_count)
+        array_of_servers_count = 0
+        listview1.Items.Clear()
+
+        bByte(0) = &HFE
+        bByte(1) = &HFD
+        bByte(2) = &H0
+        bByte(3) = &H7E
+        bByte(4) = &H37
+        bByte(5) = &H2A
+        bByte(6) = &H0
+        bByte(7) = &HFF
+        bByte(8) = &HFF
+        bByte(9) = &HFF
+
+        For i = total_query_threads To 1 Step -1
+            ThreadQuery = New Thread(AddressOf ReceiveMessages)
+            ThreadQuery.Start()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Get In Line: re-queries the selected rows round after round until ReceiveMessages finds one
+    ''' with a free slot and sets stop_selected, or Stop is pressed.
+    ''' </summary>
+    Sub BusyRedialSub()
+        If listview1.SelectedItems.Count = 0 Then
+            Dim infobox As New infobox
+            infobox.info_message.Text = "No Servers Selected"
+            Dim infobox_show As String = infobox.ShowDialog
+            infobox.Dispose()
+            Exit Sub
+        End If
+
+        stop_selected = False
+        Do
+            disable_all_buttons()
+            query_threads_finished = 0
+            ReDim array_of_servers(9999)
+            array_of_servers_count = 0
+            For Each listview_items As ListViewItem In listview1.SelectedItems
+                array_of_servers(array_of_servers_count) = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
+                array_of_servers_count = array_of_servers_count + 1
+                listview_items.Remove()
+            Next
+            ReDim Preserve array_of_servers(array_of_servers_count)
+            array_of_servers_count = 0
+
+            For i = total_query_threads To 1 Step -1
+                ThreadQuery = New Thread(AddressOf ReceiveMessages)
+                ThreadQuery.Start()
+            Next
+
+            Do While query_threads_finished < total_query_threads
+                Thread.Sleep(server_check_interval)
+            Loop
+            If stop_selected = False Then Thread.Sleep(server_timeout)
+        Loop While stop_selected = False
+    End Sub
+
+End Class
