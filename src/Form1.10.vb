@@ -262,7 +262,7 @@ Partial Public Class Form1
                             mut2.ReleaseMutex()
                             Exit Sub
                         End If
-                        If num_players < max_players Then
+                        If CInt(num_players) < CInt(max_players) Then
                             stop_selected = True
                             scanning_status.Text = "Idle"
                             enable_all_buttons()
@@ -345,7 +345,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Launch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Launch.Click
+    Private Sub Launch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Launch.Click, MenuItem3.Click
         launch_game()
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class Form1
     ''' Collects ip:query port from the selected rows and removes those rows; the workers add them
     ''' back only for servers that reply.
     ''' </summary>
-    Private Sub refresh_selected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refresh_selected.Click
+    Private Sub refresh_selected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refresh_selected.Click, MenuItem1.Click
         query_threads_finished = 0
         filters_group.Enabled = False
         retrieve_masters_group.Enabled = False
@@ -464,7 +464,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub busy_redial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles busy_redial.Click
+    Private Sub busy_redial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles busy_redial.Click, MenuItem2.Click
         ' "br" makes ReceiveMessages stop all threads at the first reply with a free slot.
         procedure_running = "br"
         BusyRedial = New Thread(AddressOf BusyRedialSub)

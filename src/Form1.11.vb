@@ -143,25 +143,7 @@ Partial Public Class Form1
                 favs_array_string = favs_array_string & aa
             End If
         Next
-        ' Rebuilt in the loop below from the entries actually written, so it matches favs.txt.
-        favs_array_string = ""
-
-        Dim fielder As StreamWriter
-
-        ' CreateText replaces favs.txt, so the whole array is written each time, skipping empty
-        ' slots.
-        fielder = File.CreateText(application_path & "favs.txt")
-
-        For Each aa As String In favs_array
-
-            If aa <> "" Then
-                fielder.WriteLine(aa)
-                favs_array_string = favs_array_string & aa
-
-            End If
-        Next
-
-        fielder.Close()
+        write_favs()
 
 
         Dim fielder2 As StreamWriter
@@ -879,7 +861,7 @@ Partial Public Class Form1
     ''' Workers see the flag only between servers, so each may still wait up to server_timeout for
     ''' its current reply.
     ''' </summary>
-    Private Sub stop_player_search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub stop_player_search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stop_button.Click
         stop_selected = True
 
     End Sub

@@ -103,7 +103,9 @@ Partial Public Class Form1
             query_threads_finished = 0
             ReDim array_of_servers(9999)
             array_of_servers_count = 0
-            For Each listview_items As ListViewItem In listview1.SelectedItems
+            Dim selected(listview1.SelectedItems.Count - 1) As ListViewItem
+            listview1.SelectedItems.CopyTo(selected, 0)
+            For Each listview_items As ListViewItem In selected
                 array_of_servers(array_of_servers_count) = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
                 array_of_servers_count = array_of_servers_count + 1
                 listview_items.Remove()
@@ -121,6 +123,50 @@ Partial Public Class Form1
             Loop
             If stop_selected = False Then Thread.Sleep(server_timeout)
         Loop While stop_selected = False
+    End Sub
+
+    ''' <summary>
+    ''' Rewrites favs.txt from favs_array, one entry a line with empty slots skipped, and rebuilds
+    ''' favs_array_string from the entries written so the two match.
+    ''' </summary>
+    Private Sub write_favs()
+        favs_array_string = ""
+        Dim fielder As StreamWriter = File.CreateText(application_path & "favs.txt")
+        For Each favourite As String In favs_array
+            If favourite <> "" Then
+                fielder.WriteLine(favourite)
+                favs_array_string = favs_array_string & favourite
+            End If
+        Next
+        fielder.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Add To Favourites: each selected row's address and query port, as the other favourite checks
+    ''' match them.
+    ''' </summary>
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        For Each listview_items As ListViewItem In listview1.SelectedItems
+            Dim server_string As String = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
+            If InStr(favs_array_string, server_string) <= 0 Then
+                favs_array_count = favs_array_count + 1
+                favs_array(favs_array_count) = server_string
+                favs_array_string = favs_array_string & server_string
+            End If
+            listview_items.ForeColor = Color.Green
+        Next
+        write_favs()
+    End Sub
+
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        For Each listview_items As ListViewItem In listview1.SelectedItems
+            Dim server_string As String = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
+            For i = 0 To favs_array.Length - 1
+                If favs_array(i) = server_string Then favs_array(i) = ""
+            Next
+            listview_items.ForeColor = listview1.ForeColor
+        Next
+        write_favs()
     End Sub
 
 End Class

@@ -214,6 +214,10 @@ reset_scanner:
         scanning_status.Text = "Idle"
     End Sub
 
+    Private Sub ql_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ql_stop.Click
+        stop_selected = True
+    End Sub
+
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Me.Visible = False
         Dim new_form1 As New Form1
