@@ -390,7 +390,10 @@ Partial Public Class Form1
         ReDim array_of_servers(9999)
         array_of_servers_count = 0
 
-        For Each listview_items As ListViewItem In Me.listview1.SelectedItems
+        ' A copy of the selection, so removing one row doesn't skip the next.
+        Dim selected(listview1.SelectedItems.Count - 1) As ListViewItem
+        listview1.SelectedItems.CopyTo(selected, 0)
+        For Each listview_items As ListViewItem In selected
             server_string = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
             array_of_servers(array_of_servers_count) = server_string
             array_of_servers_count = array_of_servers_count + 1

@@ -7,7 +7,8 @@ Partial Public Class Form1
     Private Sub apply_filters_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles apply_filters.Click
 
         'Goes through each server and deletes it if it does not meet filter requirements
-        Dim collection As ListView.ListViewItemCollection = listview1.Items                    ' The collection of items
+        Dim collection(listview1.Items.Count - 1) As ListViewItem                              ' A copy of the items, so removing one doesn't skip the next
+        listview1.Items.CopyTo(collection, 0)
         listview1.BeginUpdate()                                                                ' Start updating the listview
         Dim i As ListViewItem                                                                  ' Declares some local variables
         Dim qv_a As Integer

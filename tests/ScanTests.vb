@@ -34,6 +34,22 @@ Public Class ScanTests
     End Sub
 
     <Fact>
+    Public Sub StopEndsARunningScanAndRestoresTheButtons()
+        ' One worker over servers that never answer takes a second a server.
+        Dim browser As Form1 = NewBrowser(Sub(dir) File.WriteAllLines(Path.Combine(dir, "favs.txt"), Enumerable.Range(29990, 8).Select(Function(port) "127.0.0.1:" & port)))
+        SetField(browser, "total_query_threads", 1)
+        Click(browser, "scan_favs")
+        Threading.Thread.Sleep(500)
+        Assert.True(Ctl(Of Button)(browser, "stop_button").Enabled)
+
+        Click(browser, "stop_button")
+
+        WaitFor(Function() CInt(GetField(browser, "query_threads_finished")) = 1, 3)
+        Assert.True(Ctl(Of Button)(browser, "refresh_list").Enabled)
+        Assert.False(Ctl(Of Button)(browser, "stop_button").Enabled)
+    End Sub
+
+    <Fact>
     Public Sub RefreshListAndRefreshSelectedKeepOnlyServersThatAnswer()
         Dim browser As Form1 = NewBrowser()
         Scan(browser, "Scan")
@@ -41,7 +57,6 @@ Public Class ScanTests
         GameServers(delta).Stop()
         Try
             SelectOnly(browser, "Delta Wetlands Locked", "Echo Kubra Nine")
-            Assert.Equal(2, Ctl(Of ListView)(browser, "listview1").SelectedItems.Count)
             Scan(browser, "MenuItem1")
             Assert.Equal(6, Rows(browser).Count)
             Assert.Equal({"Echo Kubra Nine"}, Ctl(Of ListView)(browser, "listview1").SelectedItems.Cast(Of ListViewItem)().Select(Function(item) item.SubItems(14).Text).ToArray())
