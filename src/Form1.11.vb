@@ -625,10 +625,11 @@ Partial Public Class Form1
 
 
         scanning_status.Text = "Reading List Of Servers..."
+        ' Room for 10000 lines, whatever size an earlier scan left the array.
+        ReDim array_of_servers(9999)
         array_of_servers_count = 0
 
-        ' array_of_servers must already be large enough; the loop also stores the final Nothing,
-        ' so the count ends at lines + 1.
+        ' The loop also stores the final Nothing, so the count ends at lines + 1.
         Do
             list_of_servers = objStreamReader.ReadLine()
             array_of_servers(array_of_servers_count) = list_of_servers
