@@ -98,8 +98,8 @@ Partial Public Class Form1
         End If
 
         stop_selected = False
+        disable_all_buttons()
         Do
-            disable_all_buttons()
             query_threads_finished = 0
             ReDim array_of_servers(9999)
             array_of_servers_count = 0
@@ -121,8 +121,13 @@ Partial Public Class Form1
             Do While query_threads_finished < total_query_threads
                 Thread.Sleep(server_check_interval)
             Loop
-            If stop_selected = False Then Thread.Sleep(server_timeout)
+            If stop_selected = False Then
+                ' The last worker has restored the buttons; Stop stays available through the pause.
+                disable_all_buttons()
+                Thread.Sleep(server_timeout)
+            End If
         Loop While stop_selected = False
+        enable_all_buttons()
     End Sub
 
     ''' <summary>

@@ -83,10 +83,13 @@ Public Class LaunchTests
         Click(browser, "busy_redial")
         Threading.Thread.Sleep(2500)
         Assert.True(CType(GetField(browser, "BusyRedial"), Threading.Thread).IsAlive)
+        Assert.True(Ctl(Of Button)(browser, "stop_button").Enabled)
 
         Click(browser, "stop_button")
 
         WaitFor(Function() Not CType(GetField(browser, "BusyRedial"), Threading.Thread).IsAlive, 5)
+        Assert.True(Ctl(Of Button)(browser, "Launch").Enabled)
+        Assert.False(Ctl(Of Button)(browser, "stop_button").Enabled)
         Assert.Equal({"Bravo Karkand Full"}, Rows(browser).Where(Function(item) item.Selected).Select(Function(item) item.SubItems(14).Text).ToArray())
     End Sub
 
