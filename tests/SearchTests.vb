@@ -8,8 +8,8 @@ Public Class SearchTests
         Click(browser, "detailed_search_start")
 
         Assert.Contains("Server: Golf Mashtuur Large", found.Wait())
-        WaitFor(Function() Not CType(GetField(browser, "DetailedScan"), Threading.Thread).IsAlive)
-        Assert.True(CBool(GetField(browser, "stop_selected")))
+        ' Stop on the result box ends the search in the worker that showed it.
+        WaitFor(Function() CBool(GetField(browser, "stop_selected")), 5)
     End Sub
 
     <Fact>

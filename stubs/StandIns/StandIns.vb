@@ -82,10 +82,6 @@ Public Class WebServer
         acceptor.Start()
     End Sub
 
-    Public Sub [Stop]()
-        listener.Stop()
-    End Sub
-
     Private Sub Accept()
         Do
             Dim client As TcpClient
