@@ -65,7 +65,8 @@ Partial Public Class Form1
         ' Keeps count+1 slots with the last one empty, matching the loop bound in ReceiveMessages.
         ReDim Preserve array_of_servers(server_count)
         array_of_servers_count = 0
-        listview1.Items.Clear()
+        ' Cleared on the window's thread, which paints the rows by index.
+        listview1.Invoke(New MethodInvoker(AddressOf listview1.Items.Clear))
 
         bByte(0) = &HFE
         bByte(1) = &HFD
@@ -103,13 +104,16 @@ Partial Public Class Form1
             query_threads_finished = 0
             ReDim array_of_servers(9999)
             array_of_servers_count = 0
-            Dim selected(listview1.SelectedItems.Count - 1) As ListViewItem
-            listview1.SelectedItems.CopyTo(selected, 0)
-            For Each listview_items As ListViewItem In selected
-                array_of_servers(array_of_servers_count) = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
-                array_of_servers_count = array_of_servers_count + 1
-                listview_items.Remove()
-            Next
+            ' The selected rows are taken and removed on the window's thread, which paints them by index.
+            listview1.Invoke(New MethodInvoker(Sub()
+                                                   Dim selected(listview1.SelectedItems.Count - 1) As ListViewItem
+                                                   listview1.SelectedItems.CopyTo(selected, 0)
+                                                   For Each listview_items As ListViewItem In selected
+                                                       array_of_servers(array_of_servers_count) = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
+                                                       array_of_servers_count = array_of_servers_count + 1
+                                                       listview_items.Remove()
+                                                   Next
+                                               End Sub))
             ReDim Preserve array_of_servers(array_of_servers_count)
             array_of_servers_count = 0
 

@@ -36,6 +36,9 @@ Public Module Harness
         SetField(browser, "application_path", folder & "\")
         If prepare IsNot Nothing Then prepare(folder)
         browser.Show()
+        ' Hidden once loaded: the query workers add rows from their own threads, and a paint that
+        ' the waits below pump at that moment can crash Mono's drawing; a hidden form paints nothing.
+        browser.Hide()
         Return browser
     End Function
 
@@ -78,12 +81,22 @@ Public Module Harness
         Return info.Wait()
     End Function
 
+    ''' <summary>
+    ''' Waits with the window's messages pumped, as the program's message loop would, so work that
+    ''' the scan threads hand to the window's thread runs meanwhile.
+    ''' </summary>
     Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
         Dim deadline As Date = Now.AddSeconds(seconds)
         Do Until condition()
             If Now > deadline Then Throw New TimeoutException("condition not met in " & seconds & " s")
+            Application.DoEvents()
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    Public Sub Pause(ByVal milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        WaitFor(Function() Now >= until)
     End Sub
 
     ''' <summary>Clicks a scan button and waits until the last query worker has restored the buttons.</summary>
@@ -165,7 +178,11 @@ Public Class Answer(Of T As Form)
     End Function
 
     Public Function Wait(Optional ByVal seconds As Integer = 30) As String
-        If Not done.WaitOne(seconds * 1000) Then Throw New TimeoutException("no " & GetType(T).Name & " was shown")
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do Until done.WaitOne(20)
+            If Now > deadline Then Throw New TimeoutException("no " & GetType(T).Name & " was shown")
+            Application.DoEvents()
+        Loop
         Return Seen
     End Function
 End Class

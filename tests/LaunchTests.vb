@@ -15,7 +15,8 @@ Public Class LaunchTests
     End Function
 
     Private Function Launched(ByVal log As String) As String
-        WaitFor(Function() File.Exists(log))
+        ' The game may have made the log and not yet written its line.
+        WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Trim() <> "")
         Return File.ReadAllText(log).Trim()
     End Function
 
@@ -81,9 +82,10 @@ Public Class LaunchTests
         Scan(browser, "Scan")
         SelectOnly(browser, "Bravo Karkand Full")
         Click(browser, "busy_redial")
-        Threading.Thread.Sleep(2500)
+        Pause(2500)
         Assert.True(CType(GetField(browser, "BusyRedial"), Threading.Thread).IsAlive)
-        Assert.True(Ctl(Of Button)(browser, "stop_button").Enabled)
+        ' The last worker of each round restores the buttons for the moment before the pause takes Stop back.
+        WaitFor(Function() Ctl(Of Button)(browser, "stop_button").Enabled, 1)
 
         Click(browser, "stop_button")
 

@@ -39,14 +39,14 @@ Public Class ScanTests
         Dim browser As Form1 = NewBrowser(Sub(dir) File.WriteAllLines(Path.Combine(dir, "favs.txt"), Enumerable.Range(29990, 8).Select(Function(port) "127.0.0.1:" & port)))
         SetField(browser, "total_query_threads", 1)
         Click(browser, "scan_favs")
-        Threading.Thread.Sleep(500)
+        Pause(500)
         Assert.True(Ctl(Of Button)(browser, "stop_button").Enabled)
 
         Click(browser, "stop_button")
 
-        WaitFor(Function() CInt(GetField(browser, "query_threads_finished")) = 1, 3)
+        ' The worker counts itself finished before it restores the buttons, Stop last.
+        WaitFor(Function() Not Ctl(Of Button)(browser, "stop_button").Enabled, 3)
         Assert.True(Ctl(Of Button)(browser, "refresh_list").Enabled)
-        Assert.False(Ctl(Of Button)(browser, "stop_button").Enabled)
     End Sub
 
     <Fact>
