@@ -178,11 +178,7 @@ Public Class Answer(Of T As Form)
     End Function
 
     Public Function Wait(Optional ByVal seconds As Integer = 30) As String
-        Dim deadline As Date = Now.AddSeconds(seconds)
-        Do Until done.WaitOne(20)
-            If Now > deadline Then Throw New TimeoutException("no " & GetType(T).Name & " was shown")
-            Application.DoEvents()
-        Loop
+        WaitFor(Function() done.WaitOne(0), seconds)
         Return Seen
     End Function
 End Class
