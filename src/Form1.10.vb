@@ -249,15 +249,16 @@ Partial Public Class Form1
                 End Try
                 If listview_item IsNot Nothing Then
                     mut2.WaitOne()
-                    listview1.Items.Add(listview_item)
+                    ' The row is added and selected on the window's thread, which paints the list.
+                    listview1.Invoke(New MethodInvoker(Sub() listview1.Items.Add(listview_item)))
                     ' Re-queried rows stay selected, so refresh selected can be run again on the
                     ' same set.
-                    If procedure_running = "rs" Then listview_item.Selected = True
+                    If procedure_running = "rs" Then listview1.Invoke(New MethodInvoker(Sub() listview_item.Selected = True))
                     ' Busy redial: the first reply with a free slot sets stop_selected, which ends
                     ' every worker's loop. Threads that reach here after that leave without
                     ' showing a second launch message.
                     If procedure_running = "br" Then
-                        listview_item.Selected = True
+                        listview1.Invoke(New MethodInvoker(Sub() listview_item.Selected = True))
                         If stop_selected = True Then
                             mut2.ReleaseMutex()
                             Exit Sub
@@ -274,14 +275,17 @@ Partial Public Class Form1
                 End If
             End If
         End While
-        ' Whichever thread brings the count up to total_query_threads restores the controls.
+        ' Whichever thread brings the count up to total_query_threads restores the controls, on
+        ' the window's thread.
         query_threads_finished = query_threads_finished + 1
         If query_threads_finished = total_query_threads Then
-            scanning_status.Text = "Idle"
-            enable_all_buttons()
-            filters_group.Enabled = True
-            retrieve_masters_group.Enabled = True
-            listview1.EndUpdate()
+            listview1.Invoke(New MethodInvoker(Sub()
+                                                   scanning_status.Text = "Idle"
+                                                   enable_all_buttons()
+                                                   filters_group.Enabled = True
+                                                   retrieve_masters_group.Enabled = True
+                                                   listview1.EndUpdate()
+                                               End Sub))
         End If
     End Sub
 

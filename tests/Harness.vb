@@ -36,8 +36,9 @@ Public Module Harness
         SetField(browser, "application_path", folder & "\")
         If prepare IsNot Nothing Then prepare(folder)
         browser.Show()
-        ' Hidden once loaded: the query workers add rows from their own threads, and a paint that
-        ' the waits below pump at that moment can crash Mono's drawing; a hidden form paints nothing.
+        ' Hidden once loaded: the scan threads still set the status text and buttons from their own
+        ' threads, and a paint that the waits below pump at that moment can crash Mono's drawing; a
+        ' hidden form paints nothing.
         browser.Hide()
         Return browser
     End Function
@@ -99,10 +100,14 @@ Public Module Harness
         WaitFor(Function() Now >= until)
     End Sub
 
-    ''' <summary>Clicks a scan button and waits until the last query worker has restored the buttons.</summary>
+    ''' <summary>
+    ''' Clicks a scan button and waits until the last query worker has restored the controls on the
+    ''' window's thread (the filters group is enabled again), not just counted itself finished.
+    ''' </summary>
     Public Sub Scan(ByVal browser As Form1, ByVal button As String)
         Click(browser, button)
-        WaitFor(Function() CInt(GetField(browser, "query_threads_finished")) = CInt(GetField(browser, "total_query_threads")))
+        WaitFor(Function() CInt(GetField(browser, "query_threads_finished")) = CInt(GetField(browser, "total_query_threads")) _
+                    AndAlso Ctl(Of GroupBox)(browser, "filters_group").Enabled)
     End Sub
 
     Public Function Rows(ByVal browser As Form1) As List(Of ListViewItem)
