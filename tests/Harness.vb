@@ -102,12 +102,11 @@ Public Module Harness
 
     ''' <summary>
     ''' Clicks a scan button and waits until the last query worker has restored the controls on the
-    ''' window's thread (the filters group is enabled again), not just counted itself finished.
+    ''' window's thread: the click disables the filters group and only that restore enables it again.
     ''' </summary>
     Public Sub Scan(ByVal browser As Form1, ByVal button As String)
         Click(browser, button)
-        WaitFor(Function() CInt(GetField(browser, "query_threads_finished")) = CInt(GetField(browser, "total_query_threads")) _
-                    AndAlso Ctl(Of GroupBox)(browser, "filters_group").Enabled)
+        WaitFor(Function() Ctl(Of GroupBox)(browser, "filters_group").Enabled)
     End Sub
 
     Public Function Rows(ByVal browser As Form1) As List(Of ListViewItem)

@@ -44,7 +44,7 @@ Public Class ScanTests
 
         Click(browser, "stop_button")
 
-        ' The worker counts itself finished before it restores the buttons, Stop last.
+        ' The worker counts itself finished before the window's thread restores the buttons.
         WaitFor(Function() Not Ctl(Of Button)(browser, "stop_button").Enabled, 3)
         Assert.True(Ctl(Of Button)(browser, "refresh_list").Enabled)
     End Sub
