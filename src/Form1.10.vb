@@ -65,7 +65,7 @@ Partial Public Class Form1
         ' the last slot is never claimed. With 3 servers the length is 4 and indexes 0 to 2 are
         ' queried.
         While array_of_servers_count < array_of_servers.Length - 1 And stop_selected = False
-            scanning_status.Text = "Scanning " & array_of_servers_count & " of " & array_of_servers.Length - 1
+            listview1.Invoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning " & array_of_servers_count & " of " & array_of_servers.Length - 1))
             'Prevents server index variable from being changed as the thread is stopping to check the ip/ port of the server so the next thread 
             'doesnt check the same one as it is using the same reference number for the server its to check
             mut.WaitOne()
@@ -265,8 +265,10 @@ Partial Public Class Form1
                         End If
                         If CInt(num_players) < CInt(max_players) Then
                             stop_selected = True
-                            scanning_status.Text = "Idle"
-                            enable_all_buttons()
+                            listview1.Invoke(New MethodInvoker(Sub()
+                                                                   scanning_status.Text = "Idle"
+                                                                   enable_all_buttons()
+                                                               End Sub))
                             MsgBox("Launching " & listview_item.SubItems(3).Text & ":" & listview_item.SubItems(2).Text)
                         End If
                     End If
@@ -277,8 +279,7 @@ Partial Public Class Form1
         End While
         ' Whichever thread brings the count up to total_query_threads restores the controls, on
         ' the window's thread.
-        query_threads_finished = query_threads_finished + 1
-        If query_threads_finished = total_query_threads Then
+        If Interlocked.Increment(query_threads_finished) = total_query_threads Then
             listview1.Invoke(New MethodInvoker(Sub()
                                                    scanning_status.Text = "Idle"
                                                    enable_all_buttons()

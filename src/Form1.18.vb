@@ -31,7 +31,7 @@ Partial Public Class Form1
         Dim list_of_servers As String
         Dim server_count As Integer = 0
 
-        scanning_status.Text = "Retrieving Server List"
+        listview1.Invoke(New MethodInvoker(Sub() scanning_status.Text = "Retrieving Server List"))
         ReDim array_of_servers(9999)
 
         If list_requested = "f" Then
@@ -99,7 +99,7 @@ Partial Public Class Form1
         End If
 
         stop_selected = False
-        disable_all_buttons()
+        listview1.Invoke(New MethodInvoker(AddressOf disable_all_buttons))
         Do
             query_threads_finished = 0
             ReDim array_of_servers(9999)
@@ -127,11 +127,11 @@ Partial Public Class Form1
             Loop
             If stop_selected = False Then
                 ' The last worker has restored the buttons; Stop stays available through the pause.
-                disable_all_buttons()
+                listview1.Invoke(New MethodInvoker(AddressOf disable_all_buttons))
                 Thread.Sleep(server_timeout)
             End If
         Loop While stop_selected = False
-        enable_all_buttons()
+        listview1.Invoke(New MethodInvoker(AddressOf enable_all_buttons))
     End Sub
 
     ''' <summary>
