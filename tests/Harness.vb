@@ -36,7 +36,7 @@ Public Module Harness
         SetField(browser, "application_path", folder & "\")
         If prepare IsNot Nothing Then prepare(folder)
         browser.Show()
-        ' Hidden once loaded: the scans now change the list, status text and buttons on the window's
+        ' Hidden once loaded: the scans change the list, status text and buttons on the window's
         ' thread, but the filters' undo, the searches and Quicklaunch still set controls from their own
         ' threads, and a paint that the waits below pump at that moment can crash Mono's drawing; a
         ' hidden form paints nothing.
