@@ -82,13 +82,20 @@ Partial Public Class Form1
             Dim server_port As String = Strings.Right(tempstring, Len(tempstring) - InStr(tempstring, ":"))  ' Contains port of server
             Dim server_ip As String
             If tempstring = "" Then Continue While
-            server_ip = Strings.Left(tempstring, InStr(tempstring, ":") - 1)         'ip of server
+            Dim PORT1 As Integer
+            Dim address2 As IPAddress
+            ' An entry that is not ip:port, such as a favourite entered as a host name, is skipped.
+            Try
+                server_ip = Strings.Left(tempstring, InStr(tempstring, ":") - 1)         'ip of server
+                PORT1 = CInt(server_port)
+                address2 = IPAddress.Parse(server_ip)
+            Catch
+                Continue While
+            End Try
             Dim server_name As String
             Dim rec_count As Integer = 0
 
             ' Puts Information from server into bytes and then trims bytes to only useful info
-            Dim PORT1 As Integer = CInt(server_port)
-            Dim address2 As IPAddress = IPAddress.Parse(server_ip)
             Dim UDPSock As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
             Dim bytes() As Byte
             Dim intCounter As Integer
@@ -238,9 +245,9 @@ Partial Public Class Form1
                             listview_item.SubItems.Add(num_players & "/" & max_players)
                             listview_item.SubItems.Add(servermapsize)
                             listview_item.SubItems.Add(Mid(server_info, InStr(server_info, "gamever") + 7, InStr(server_info, "mapname") - InStr(server_info, "gamever") - 7))
-                            ' A server whose ip:query port appears in the favorites string is
-                            ' shown in green.
-                            If InStr(favs_array_string, server_ip & ":" & server_port) > 0 Then listview_item.ForeColor = Color.Green
+                            ' A server whose ip:query port is one of the favorites is shown in
+                            ' green.
+                            If Array.IndexOf(favs_array, server_ip & ":" & server_port) >= 0 Then listview_item.ForeColor = Color.Green
                         End If
                     End If
                 Catch
@@ -275,6 +282,8 @@ Partial Public Class Form1
                     mut2.ReleaseMutex()
                     returned_count = returned_count + 1
                 End If
+            Else
+                UDPSock.Close()
             End If
         End While
         ' Whichever thread brings the count up to total_query_threads restores the controls, on
@@ -359,10 +368,6 @@ Partial Public Class Form1
     ''' back only for servers that reply.
     ''' </summary>
     Private Sub refresh_selected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refresh_selected.Click, MenuItem1.Click
-        query_threads_finished = 0
-        filters_group.Enabled = False
-        retrieve_masters_group.Enabled = False
-        procedure_running = "rs"
         If listview1.SelectedItems.Count = 0 Then
             Dim infobox As New infobox
             infobox.info_message.Text = "No Servers Selected"
@@ -370,6 +375,10 @@ Partial Public Class Form1
             infobox.Dispose()
             Exit Sub
         End If
+        query_threads_finished = 0
+        filters_group.Enabled = False
+        retrieve_masters_group.Enabled = False
+        procedure_running = "rs"
 
         Dim text_encoding As UnicodeEncoding = New UnicodeEncoding()
         Dim server_string As String

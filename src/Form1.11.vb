@@ -80,8 +80,8 @@ Partial Public Class Form1
             fielder3 = New StreamReader(application_path & "battlefield2.gsl")
             server_count = 0
 
-            ' The first pass counts only non-empty lines; the second pass stores every line,
-            ' including the Nothing that ends the loop.
+            ' Both passes take only non-empty lines, so the second stores no more than the first
+            ' counted.
             Do
                 list_of_servers = fielder3.ReadLine()
 
@@ -105,8 +105,8 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            ' ReDim to server_count gives server_count + 1 slots: one per server plus one for the
-            ' final Nothing.
+            ' ReDim to server_count gives server_count + 1 slots: one per server plus one left
+            ' empty.
             ReDim temp_array(server_count)
 
 
@@ -118,24 +118,25 @@ Partial Public Class Form1
             Do
                 list_of_servers = fielder4.ReadLine()
 
-                temp_array(server_count) = list_of_servers
+                If list_of_servers <> "" Then
+                    temp_array(server_count) = list_of_servers
 
-                server_count = server_count + 1
+                    server_count = server_count + 1
+                End If
 
             Loop Until (list_of_servers Is Nothing)
 
             fielder4.Close()
         End If
 
-        ' Drops the last slot, which holds the trailing Nothing (name search) or the unused slot
-        ' (address entry). With 3 servers the upper bound goes from 3 to 2.
+        ' Drops the last slot, which both the name search and the address entry leave empty. With
+        ' 3 servers the upper bound goes from 3 to 2.
         ReDim Preserve temp_array(temp_array.GetUpperBound(0) - 1)
 
         For Each aa As String In temp_array
 
-            ' An entry counts as present if its text appears anywhere in the joined string, so an
-            ' address contained inside a longer stored one is also skipped.
-            If InStr(favs_array_string, aa) <= 0 Then
+            ' An entry counts as present only if it equals a stored favourite.
+            If Array.IndexOf(favs_array, aa) < 0 Then
                 ' The count is raised before the store, so index 0 of favs_array is never written
                 ' here.
                 favs_array_count = favs_array_count + 1
@@ -221,10 +222,10 @@ Partial Public Class Form1
 
         Try
             ' LocalMachine is read first and CurrentUser second, so a CurrentUser value wins when
-            ' both exist. A missing key gives Nothing, GetValue then throws, and the Catch keeps
-            ' any earlier value.
+            ' both exist. Both keys are opened to read only. A missing key gives Nothing, GetValue
+            ' then throws, and the Catch keeps any earlier value; a missing value keeps it too.
             key = Registry.LocalMachine
-            key = key.OpenSubKey("SOFTWARE\\Electronic Arts\\EA Games\\Battlefield 2", True)
+            key = key.OpenSubKey("SOFTWARE\\Electronic Arts\\EA Games\\Battlefield 2")
             InstallDir = key.GetValue("InstallDir")
         Catch
 
@@ -232,8 +233,8 @@ Partial Public Class Form1
 
         Try
             key = Registry.CurrentUser
-            key = key.OpenSubKey("SOFTWARE\\Electronic Arts\\EA Games\\Battlefield 2", True)
-            InstallDir = key.GetValue("InstallDir")
+            key = key.OpenSubKey("SOFTWARE\\Electronic Arts\\EA Games\\Battlefield 2")
+            InstallDir = key.GetValue("InstallDir", InstallDir)
 
         Catch
 
@@ -624,7 +625,7 @@ Partial Public Class Form1
         End Try
 
 
-        scanning_status.Text = "Reading List Of Servers..."
+        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Reading List Of Servers..."))
         ' Room for 10000 lines, whatever size an earlier scan left the array.
         ReDim array_of_servers(9999)
         array_of_servers_count = 0
@@ -635,11 +636,12 @@ Partial Public Class Form1
             array_of_servers(array_of_servers_count) = list_of_servers
             array_of_servers_count = array_of_servers_count + 1
         Loop Until (list_of_servers Is Nothing)
+        objStreamReader.Close()
 
         ' With 3 lines the count is 4, giving indexes 0..4 where slots 3 and 4 are Nothing.
         ReDim Preserve array_of_servers(array_of_servers_count)
 
-        scanning_status.Text = "Writing Servers To Array..."
+        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Writing Servers To Array..."))
 
         ReDim full_search_server_array(array_of_servers_count)
 
@@ -650,7 +652,7 @@ Partial Public Class Form1
             array_of_servers_count = array_of_servers_count + 1
         Loop
 
-        scanning_status.Text = "Scanning Servers..."
+        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning Servers..."))
 
         number_of_threads = total_query_threads
         ' Reset to 0 because workers use it as the shared next-index cursor.
@@ -688,7 +690,7 @@ Partial Public Class Form1
         ' the condition then ends that worker.
         While (array_of_servers_count < array_of_servers.Length And stop_selected = False)
 
-            scanning_status.Text = "Scanning " & array_of_servers_count & " of " & array_of_servers.Length
+            listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning " & array_of_servers_count & " of " & array_of_servers.Length))
 
 
             ' Reading and incrementing under mut gives each index to exactly one worker.
@@ -711,18 +713,17 @@ Partial Public Class Form1
                 server_ip = CType(full_search_server_array(server_count_number), String)
                 ' For a 12-character entry with the colon at position 8, the port is the last 4
                 ' characters and the host the first 7. Entries without a colon, including the
-                ' Nothing slots, make Left throw on a negative length and are skipped by the
-                ' Catch.
+                ' Nothing slots, make Left throw on a negative length, and a bad port or address
+                ' makes its conversion throw; the Catch skips them.
                 ip_port = Microsoft.VisualBasic.Right(server_ip, Len(server_ip) - InStr(server_ip, ":"))
                 ip = Microsoft.VisualBasic.Left(server_ip, (InStr(server_ip, ":") - 1))
+
+                port = CType(ip_port, Integer)
+
+                ip_address = IPAddress.Parse(ip)
             Catch
                 Continue While
             End Try
-
-
-            port = CType(ip_port, Integer)
-
-            ip_address = IPAddress.Parse(ip)
 
             ' ReDim 3000 gives 3001 bytes; Receive reads at most 3000.
             ReDim receivedByte(3000)
@@ -752,8 +753,10 @@ Partial Public Class Form1
                 Try
                     udp_socket.Receive((receivedByte), 0, 3000, SocketFlags.None)
                 Catch
+                    udp_socket.Close()
                     Continue While
                 End Try
+                udp_socket.Close()
 
 
                 requestEndTick = Now.Ticks
@@ -767,9 +770,9 @@ Partial Public Class Form1
                     requestPing = (requestEndTick - requestStartTick) / 10000
                 End If
 
-                ' The shown ping is the number of polls waited, not milliseconds; a reply after 3
-                ' polls shows as 3.
-                requestPing = responseTime
+                ' The shown ping is the polls waited times server_check_interval, as in the server
+                ' list; a reply after 3 polls of 5 ms shows as 15.
+                requestPing = responseTime * server_check_interval
 
 
                 cleanPos = 0
@@ -836,14 +839,14 @@ Partial Public Class Form1
                     If msg_box_ret1 = 6 Then
                         stop_selected = True
                         array_of_servers_count = 0
-                        scanning_status.Text = "Idle"
+                        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                         MsgBox("Launch")
                     End If
 
                     If msg_box_ret1 = 2 Then
                         stop_selected = True
                         array_of_servers_count = 0
-                        scanning_status.Text = "Idle"
+                        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                     End If
                     ' The Mutex must be released by the same thread on every path, which is why
                     ' the early exit above releases it first.
@@ -851,10 +854,12 @@ Partial Public Class Form1
 
                 End If
 
+            Else
+                udp_socket.Close()
             End If
         End While
-        ' Every worker sets the status to Idle as it exits.
-        scanning_status.Text = "Idle"
+        ' Every worker sets the status to Idle as it exits, on the window's thread.
+        listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
     End Sub
 
 

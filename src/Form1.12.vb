@@ -29,12 +29,12 @@ Partial Public Class Form1
 			a_sr = New IO.StreamReader(res.GetResponseStream, System.Text.Encoding.Default)
 		Catch
 			MsgBox("Unable To Validate - Visit BF2L Homepage")
-			scanning_status.Text = "Idle"
+			listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
 			Exit Sub
 		End Try
 
 		Dim ThreadCountVar As Integer
-		scanning_status.Text = "Reading List Of Servers..."
+		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Reading List Of Servers..."))
 		array_of_servers_count = 0
 		Do
 			a_saine = a_sr.ReadLine
@@ -46,11 +46,12 @@ Partial Public Class Form1
 			array_of_servers(array_of_servers_count) = a_saine
 			array_of_servers_count = array_of_servers_count + 1
 		Loop Until a_saine Is Nothing
+		a_sr.Close()
 		' Three lines give a count of 4 and a length of 5, with the last two entries Nothing.
 		' Those fail in the parse below and are skipped.
 		ReDim Preserve array_of_servers(array_of_servers_count)
 
-		scanning_status.Text = "Writing Servers To Array..."
+		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Writing Servers To Array..."))
 		' Sized to the same count+1 length as array_of_servers, so the copy loop below stays in
 		' bounds.
 		ReDim full_search_server_array(array_of_servers_count)
@@ -60,14 +61,16 @@ Partial Public Class Form1
 			array_of_servers_count = array_of_servers_count + 1
 		End While
 
-		scanning_status.Text = "Scanning Servers..."
+		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning Servers..."))
 		ThreadCountVar = total_query_threads
 		' array_of_servers_count is reused as the shared next-server index, so it must be 0 before
 		' any thread starts.
 		array_of_servers_count = 0
 
-		' Names are appended with no separator and the lists are not cleared here, so repeated
-		' scans keep adding. Matching below uses InStr on these strings.
+		' The lists start empty on every search and names are appended with no separator.
+		' Matching below uses InStr on these strings.
+		maps_l = ""
+		maps_o = ""
 		If dp_c.Text = "l" Then maps_l = maps_l & "dalian_plant"
 		If dp_c.Text = "o" Then maps_o = maps_o & "dalian_plant"
 		If do_c.Text = "l" Then maps_l = maps_l & "daqing_oilfields"
@@ -105,7 +108,7 @@ Partial Public Class Form1
 	End Sub
 	Public Sub DetailedScannerThread()
 		While (array_of_servers_count < array_of_servers.Length And stop_selected = False)
-			scanning_status.Text = ("Scanning " & array_of_servers_count & " of " & array_of_servers.Length)
+			listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = ("Scanning " & array_of_servers_count & " of " & array_of_servers.Length)))
 			mut.WaitOne()
 			Dim a, c As Integer
 			Dim ipd As Net.IPEndPoint
@@ -164,11 +167,12 @@ Partial Public Class Form1
 				Try
 					s.Receive(iRset, 0, 3000, Net.Sockets.SocketFlags.None)
 				Catch
+					s.Close()
 					Continue While
 				End Try
                 b = Now.Ticks : If (b - starttime) = 0 Then e = 0 Else e = (b - starttime) / 10000
-                ' e now holds the poll count, so the ping shown is polls times 25: 4 polls display
-                ' 100.
+                ' e now holds the poll count, so the ping shown is polls times server_check_interval,
+                ' as in the server list: 4 polls of 5 ms display 20.
                 e = counter
                 Dim arrjk As Integer = 0
 				Dim charint As Integer = 0
@@ -224,11 +228,12 @@ Partial Public Class Form1
                                     If Not ((qf_mapsize_s.Text = "0") And (map_size = 16)) Then
                                         Select Case qf_maps.Text
                                             Case "Likes Only"
-                                                If InStr(maps_l, movement_obstacle) > 0 Then GoTo found_match Else Continue While
+                                                ' The lists hold lower-case names.
+                                                If InStr(maps_l, LCase(movement_obstacle)) > 0 Then GoTo found_match Else Continue While
                                             Case "All Except Dislikes"
                                                 ' Matches when the map name appears in either the
                                                 ' liked or the "o" list.
-                                                If InStr(maps_l & maps_o, movement_obstacle) > 0 Then GoTo found_match Else Continue While
+                                                If InStr(maps_l & maps_o, LCase(movement_obstacle)) > 0 Then GoTo found_match Else Continue While
                                             Case "All"
                                                 GoTo found_match
                                             Case Else
@@ -249,7 +254,7 @@ found_match:
 
                                         g = New bb_messagebox
                                         g.server_found_message.Text = "server Match found!"
-                                        g.server_found_text.Text = "Server: " & taboo_server_name & vbLf & "Ping: " & (CDbl(e) * 25)
+                                        g.server_found_text.Text = "Server: " & taboo_server_name & vbLf & "Ping: " & (CDbl(e) * server_check_interval)
                                         g.return_string.Text = h
                                         ' ShowDialog returns a DialogResult; 6 is Yes and 2 is
                                         ' Cancel. Both set stop_selected, which ends every
@@ -258,13 +263,13 @@ found_match:
                                         If (CDbl(JoinSelected) = 6) Then
                                             stop_selected = True
                                             array_of_servers_count = 0
-                                            scanning_status.Text = "Idle"
+                                            listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                                             MsgBox("Launch")
                                         End If
                                         If (CDbl(JoinSelected) = 2) Then
                                             stop_selected = True
                                             array_of_servers_count = 0
-                                            scanning_status.Text = "Idle"
+                                            listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                                         End If
                                         mut3.ReleaseMutex()
                                     End If
@@ -273,9 +278,11 @@ found_match:
                         End If
                     End If
 				End If
+			Else
+				s.Close()
 			End If
 		End While
-		scanning_status.Text = "Idle"
+		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
 	End Sub
     ''' <summary>
     ''' Mirrors the slider value into the text box.

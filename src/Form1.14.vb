@@ -31,7 +31,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub undo_filters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles undo_filters.Click
-        UndoLastFilterThread = New Thread(AddressOf Me.UndoLastFilter)
+        ' The undo runs on the window's thread, which owns the list, label and buttons it changes, so
+        ' two undos never change the stack and its count at once.
+        UndoLastFilterThread = New Thread(Sub() listview1.Invoke(New MethodInvoker(AddressOf Me.UndoLastFilter)))
         UndoLastFilterThread.Start()
     End Sub
 
@@ -70,9 +72,8 @@ Partial Public Class Form1
             Next X
 
             ' The favourite key is column 3, a colon, then column 1 ("x" and "y" give "x:y"). It
-            ' is matched as a substring of favs_array_string, in which all favourite lines are
-            ' joined with no separator.
-            If InStr(favs_array_string, this_filter_entry.SubItems(3).Text & ":" & this_filter_entry.SubItems(1).Text) > 0 Then
+            ' must equal one of the favourites.
+            If Array.IndexOf(favs_array, this_filter_entry.SubItems(3).Text & ":" & this_filter_entry.SubItems(1).Text) >= 0 Then
                 this_filter_entry.ForeColor = Color.Green
             End If
 
@@ -488,7 +489,7 @@ escape:
         ' first.
         ChDir(application_path)
 
-        Dim call_info As String
+        Dim call_info As String = " -N battlefield2 -o 1"
 
         If list_requested <> "f" Then
             ' The window is hidden and Shell waits for gslist to exit, so this handler does not

@@ -46,15 +46,18 @@ Partial Public Class Form1
                 counter = counter + 1
             Loop
             If sServer.Available = 0 Then
-                'No reply, do nothing
+                'No reply, so the socket is only closed
+                sServer.Close()
             Else
                 Dim bChallenge(sServer.Available) As Byte ' Make empty byte
                 Dim socket_error As Exception
                 Try
                     sServer.Receive(bChallenge, 0, sServer.Available, SocketFlags.None)
                 Catch socket_error
+                    sServer.Close()
                     Exit Sub
                 End Try
+                sServer.Close()
                 Dim bChallenge2(bChallenge.Length) As Byte 'Make 2nd byte that is populated with only the challenge
                 Dim counter1 As Integer = 0
                 Dim counter2 As Integer = 0
@@ -85,8 +88,9 @@ Partial Public Class Form1
                 serverinfo.si_players.Text = GetInfo("numplayers", si_info) & "/" & GetInfo("maxplayers", si_info)
                 serverinfo.si_roundpermap.Text = GetInfo("roundtime", si_info)
                 serverinfo.si_ticketratio.Text = GetInfo("bf2_ticketratio", si_info)
-                serverinfo.si_teamratio.Text = Mid(GetInfo("bf2_teamratio", si_info), 1, InStr(GetInfo("bf2_teamratio", si_info), ".", CompareMethod.Binary) - 1)
-                serverinfo.si_spawntime.Text = Mid(GetInfo("bf2_spawntime", si_info), 1, InStr(GetInfo("bf2_spawntime", si_info), ".", CompareMethod.Binary) - 1)
+                ' The whole number before any decimal point.
+                serverinfo.si_teamratio.Text = Mid(GetInfo("bf2_teamratio", si_info), 1, InStr(GetInfo("bf2_teamratio", si_info) & ".", ".", CompareMethod.Binary) - 1)
+                serverinfo.si_spawntime.Text = Mid(GetInfo("bf2_spawntime", si_info), 1, InStr(GetInfo("bf2_spawntime", si_info) & ".", ".", CompareMethod.Binary) - 1)
                 If GetInfo("numplayers", si_info) = GetInfo("maxplayers", si_info) Then
                     serverinfo.button_action.Text = "Get In Line"
                 End If
@@ -262,7 +266,9 @@ Partial Public Class Form1
     Public Function GetInfo(ByVal label As String, ByVal si_info As String)
         label = label & "\"
         Dim info As String = si_info
-        info = Mid(si_info, InStr(si_info, label, CompareMethod.Binary) + Len(label), Len(si_info) - (InStr(si_info, "label", CompareMethod.Binary) + Len(label)))
+        ' The value runs to the end of si_info, whose last "\" the caller appends, then is cut at
+        ' its first "\".
+        info = Mid(si_info, InStr(si_info, label, CompareMethod.Binary) + Len(label), Len(si_info) - (InStr(si_info, label, CompareMethod.Binary) + Len(label)) + 1)
         info = Mid(info, 1, InStr(info, "\", CompareMethod.Binary) - 1)
         Return info
     End Function

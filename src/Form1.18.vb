@@ -157,7 +157,7 @@ Partial Public Class Form1
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         For Each listview_items As ListViewItem In listview1.SelectedItems
             Dim server_string As String = listview_items.SubItems(3).Text & ":" & listview_items.SubItems(1).Text
-            If InStr(favs_array_string, server_string) <= 0 Then
+            If Array.IndexOf(favs_array, server_string) < 0 Then
                 favs_array_count = favs_array_count + 1
                 favs_array(favs_array_count) = server_string
                 favs_array_string = favs_array_string & server_string

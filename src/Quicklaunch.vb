@@ -38,7 +38,9 @@ Public Class Quicklaunch
         End With
 
         ' The list download and scan run off the UI thread, and SQInitialize starts the scanner
-        ' once the list is built.
+        ' once the list is built. Go stays off until the scan ends, so two scans never share the
+        ' list and its counter.
+        ql_launch.Enabled = False
         QInitialize = New Thread(AddressOf SQInitialize)
         QInitialize.Start()
     End Sub
@@ -52,15 +54,25 @@ Public Class Quicklaunch
         Dim Line As String
         Dim Counter As Integer
 
-        scanning_status.Text = "Retrieving Server List..."
+        Invoke(New MethodInvoker(Sub() scanning_status.Text = "Retrieving Server List..."))
 
         Request = HttpWebRequest.Create("http://www.serverlist.example/bf2l/s_populated_ipp.txt")
         Request.KeepAlive = False
-        Response = Request.GetResponse()
-        Receive = New System.IO.StreamReader(Response.GetResponseStream(), System.Text.Encoding.Default)
+        ' If the list cannot be fetched, the scan ends before it starts.
+        Try
+            Response = Request.GetResponse()
+            Receive = New System.IO.StreamReader(Response.GetResponseStream(), System.Text.Encoding.Default)
+        Catch
+            MsgBox("Unable To Retrieve Server List")
+            Invoke(New MethodInvoker(Sub()
+                                         scanning_status.Text = "Idle"
+                                         ql_launch.Enabled = True
+                                     End Sub))
+            Exit Sub
+        End Try
 
         ReDim array_of_servers(9999)
-        scanning_status.Text = "Creating Server Array..."
+        Invoke(New MethodInvoker(Sub() scanning_status.Text = "Creating Server Array..."))
         Counter = 0
         Do
             Line = Receive.ReadLine()
@@ -71,6 +83,7 @@ Public Class Quicklaunch
             array_of_servers(Counter) = Line
             Counter = Counter + 1
         Loop Until Line Is Nothing
+        Receive.Close()
 
         ' The read loop also stores the final Nothing, so Counter ends one past it. With 3 lines,
         ' Counter is 4 and the array keeps indices 0 to 2.
@@ -97,24 +110,34 @@ Public Class Quicklaunch
             ' is not stopped at once.
             If stop_selected = True Then
                 stop_selected = False
-                scanning_status.Text = "Idle"
+                Invoke(New MethodInvoker(Sub()
+                                             scanning_status.Text = "Idle"
+                                             ql_launch.Enabled = True
+                                         End Sub))
                 array_of_servers_count = 0
                 Exit Sub
             Else
                 RIGHT = array_of_servers(array_of_servers_count)
                 ' Each line must be "address:port". The text after the first colon is the port and
-                ' the text before it is the address.
-                servData = Strings.Right(RIGHT, Len(RIGHT) - InStr(RIGHT, ":"))
-                LEFT = Strings.Left(RIGHT, InStr(RIGHT, ":") - 1)
+                ' the text before it is the address. A line that is not, such as a blank one, is
+                ' skipped.
+                Dim servPort As Integer
+                Dim servIP As System.Net.IPAddress
+                Try
+                    servData = Strings.Right(RIGHT, Len(RIGHT) - InStr(RIGHT, ":"))
+                    LEFT = Strings.Left(RIGHT, InStr(RIGHT, ":") - 1)
+                    servPort = CInt(servData)
+                    servIP = System.Net.IPAddress.Parse(LEFT)
+                Catch ex As Exception
+                    GoTo next_server
+                End Try
 
-                scanning_status.Text = "Scanning " & Str(array_of_servers_count + 1) & " of " & array_of_servers.Length
+                Invoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning " & Str(array_of_servers_count + 1) & " of " & array_of_servers.Length))
 
                 Dim sServer As Socket
                 Dim pTo As IPEndPoint
                 Dim end_time_temp As Long
                 Dim start_time_temp As Long
-                Dim servPort As Integer = CInt(servData)
-                Dim servIP As System.Net.IPAddress = System.Net.IPAddress.Parse(LEFT)
                 ReDim rcvB(3000)
                 sServer = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
                 pTo = New IPEndPoint(servIP, servPort)
@@ -134,8 +157,10 @@ Public Class Quicklaunch
                     Try
                         sServer.Receive(rcvB, 0, 3000, SocketFlags.None)
                     Catch ex As Exception
+                        sServer.Close()
                         GoTo next_server
                     End Try
+                    sServer.Close()
 
                     end_time_temp = Now().Ticks
                     If end_time_temp - start_time_temp = 0 Then
@@ -168,41 +193,53 @@ Public Class Quicklaunch
 
                     Dim temp_server_data As String = Trim(System.Text.Encoding.ASCII.GetString(tempB))
 
-                    servname = Mid(temp_server_data, InStr(temp_server_data, "ostname") + 7, InStr(temp_server_data, "gamename") - 8)
-                    'start verifying server 
-                    If servname <> "" Then
-                        gametype = Mid(temp_server_data, InStr(temp_server_data, "bf2_mapsize") + 11, InStr(temp_server_data, "bf2_globalunlocks") - InStr(temp_server_data, "bf2_mapsize") - 11)
-                        mapname = Mid(temp_server_data, InStr(temp_server_data, "mapname") + 7, InStr(temp_server_data, "gametype") - InStr(temp_server_data, "mapname") - 7)
-                        Dim temp_mapname, new_mapname As String
-                        temp_mapname = mapname.Replace("_", " ")
-                        new_mapname = StrConv(temp_mapname, VbStrConv.ProperCase)
+                    ' A reply that lacks a key, or has a value that is not a number, moves on to the
+                    ' next server.
+                    Try
+                        servname = Mid(temp_server_data, InStr(temp_server_data, "ostname") + 7, InStr(temp_server_data, "gamename") - 8)
+                        'start verifying server 
+                        If servname <> "" Then
+                            gametype = Mid(temp_server_data, InStr(temp_server_data, "bf2_mapsize") + 11, InStr(temp_server_data, "bf2_globalunlocks") - InStr(temp_server_data, "bf2_mapsize") - 11)
+                            mapname = Mid(temp_server_data, InStr(temp_server_data, "mapname") + 7, InStr(temp_server_data, "gametype") - InStr(temp_server_data, "mapname") - 7)
+                            Dim temp_mapname, new_mapname As String
+                            temp_mapname = mapname.Replace("_", " ")
+                            new_mapname = StrConv(temp_mapname, VbStrConv.ProperCase)
 
-                        ' Each value runs from the end of its key to the start of the next key,
-                        ' and 10 is the length of "numplayers".
-                        numplayers = Mid(temp_server_data, InStr(temp_server_data, "numplayers") + 10, InStr(temp_server_data, "maxplayers") - InStr(temp_server_data, "numplayers") - 10)
-                        maxplayers = Mid(temp_server_data, (InStr(temp_server_data, "maxplayers") + 10), InStr(temp_server_data, "gamemode") - InStr(temp_server_data, "maxplayers") - 10)
-                        hostport = Mid(temp_server_data, InStr(temp_server_data, "hostport") + 8, InStr(temp_server_data, "bf2_dedicated") - InStr(temp_server_data, "hostport") - 8)
+                            ' Each value runs from the end of its key to the start of the next key,
+                            ' and 10 is the length of "numplayers".
+                            numplayers = Mid(temp_server_data, InStr(temp_server_data, "numplayers") + 10, InStr(temp_server_data, "maxplayers") - InStr(temp_server_data, "numplayers") - 10)
+                            maxplayers = Mid(temp_server_data, (InStr(temp_server_data, "maxplayers") + 10), InStr(temp_server_data, "gamemode") - InStr(temp_server_data, "maxplayers") - 10)
+                            hostport = Mid(temp_server_data, InStr(temp_server_data, "hostport") + 8, InStr(temp_server_data, "bf2_dedicated") - InStr(temp_server_data, "hostport") - 8)
 
-                        ' An empty filter matches every server.
-                        If ql_server.Text = "" OrElse InStr(servname, ql_server.Text) > 0 Then
-                            ' Free slots must equal the chosen number exactly. For example, 32 max
-                            ' with 28 players matches 4.
-                            If ((CDbl(maxplayers) - CDbl(numplayers)) = CDbl(ql_freespots.Text)) Then
-                                Dim new_message As bb_messagebox
-                                Dim confirmation As String
-                                new_message = New bb_messagebox
-                                confirmation = new_message.ShowDialog
-                                ' 6 and 2 are DialogResult Yes and Cancel. Any other answer keeps
-                                ' scanning.
-                                If CDbl(confirmation) = 6 Then
-                                    MsgBox("Launch")
-                                    GoTo reset_scanner
-                                ElseIf CDbl(confirmation) = 2 Then
-                                    GoTo reset_scanner
+                            ' An empty field matches every server. The map is matched in its shown
+                            ' form, such as "Strike At Karkand", and the ping must be below the
+                            ' number given.
+                            If (ql_server.Text = "" OrElse InStr(servname, ql_server.Text) > 0) _
+                                AndAlso (ql_map.Text = "" OrElse InStr(new_mapname, ql_map.Text) > 0) _
+                                AndAlso (ql_ping.Text = "" OrElse CDbl(temp_ping) < Val(ql_ping.Text)) Then
+                                ' Free slots must equal the chosen number exactly. For example, 32 max
+                                ' with 28 players matches 4.
+                                If ((CDbl(maxplayers) - CDbl(numplayers)) = CDbl(ql_freespots.Text)) Then
+                                    Dim new_message As bb_messagebox
+                                    Dim confirmation As String
+                                    new_message = New bb_messagebox
+                                    confirmation = new_message.ShowDialog
+                                    ' 6 and 2 are DialogResult Yes and Cancel. Any other answer keeps
+                                    ' scanning.
+                                    If CDbl(confirmation) = 6 Then
+                                        MsgBox("Launch")
+                                        GoTo reset_scanner
+                                    ElseIf CDbl(confirmation) = 2 Then
+                                        GoTo reset_scanner
+                                    End If
                                 End If
                             End If
                         End If
-                    End If
+                    Catch ex As Exception
+                        GoTo next_server
+                    End Try
+                Else
+                    sServer.Close()
                 End If
             End If
 next_server:
@@ -211,7 +248,10 @@ next_server:
         MsgBox("No Servers Found")
 reset_scanner:
         array_of_servers_count = 0
-        scanning_status.Text = "Idle"
+        Invoke(New MethodInvoker(Sub()
+                                     scanning_status.Text = "Idle"
+                                     ql_launch.Enabled = True
+                                 End Sub))
     End Sub
 
     Private Sub ql_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ql_stop.Click

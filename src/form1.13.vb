@@ -174,7 +174,8 @@ servergone:                                                                     
 
 
     Private Sub reset_filters_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reset_filters.Click
-        ResetFiltersThread = New Thread(New ThreadStart(AddressOf ResetFilters))
+        ' The reset runs on the window's thread, which owns the list, label and buttons it changes.
+        ResetFiltersThread = New Thread(Sub() listview1.Invoke(New MethodInvoker(AddressOf ResetFilters)))
         ResetFiltersThread.Start()
     End Sub
 
@@ -214,7 +215,7 @@ servergone:                                                                     
             If x <> "eosmarker" Then
 
                 ' Server is in the favourites file
-                If InStr(favs_array_string, item_x.SubItems.Item(3).Text & ":" & item_x.SubItems.Item(1).Text) > 0 Then item_x.ForeColor = Color.Green
+                If Array.IndexOf(favs_array, item_x.SubItems.Item(3).Text & ":" & item_x.SubItems.Item(1).Text) >= 0 Then item_x.ForeColor = Color.Green
 
                 listview1.Items.AddRange(New ListViewItem() {item_x})
 

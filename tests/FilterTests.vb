@@ -106,6 +106,7 @@ Public Class FilterTests
         Click(browser, "apply_filters")
         Assert.Equal(StubNames(Function(server) server.Value("bf2_ranked") = "1" AndAlso server.Value("bf2_autorec") = "1"), Names(browser))
 
+        Dim setters As List(Of Integer) = StatusSetters(browser)
         Click(browser, "undo_filters")
         WaitFor(Function() Not CType(GetField(browser, "UndoLastFilterThread"), Threading.Thread).IsAlive)
         Assert.Equal(Flag("bf2_ranked", "1"), Names(browser))
@@ -115,6 +116,7 @@ Public Class FilterTests
         WaitFor(Function() Not CType(GetField(browser, "ResetFiltersThread"), Threading.Thread).IsAlive)
         Assert.Equal(StubNames(Function(server) True), Names(browser))
         Assert.False(Ctl(Of Button)(browser, "undo_filters").Enabled)
+        OnlyTheWindowsThread(setters)
     End Sub
 
     <Fact>

@@ -36,10 +36,9 @@ Public Module Harness
         SetField(browser, "application_path", folder & "\")
         If prepare IsNot Nothing Then prepare(folder)
         browser.Show()
-        ' Hidden once loaded: the scans change the list, status text and buttons on the window's
-        ' thread, but the filters' undo, the searches and Quicklaunch still set controls from their own
-        ' threads, and a paint that the waits below pump at that moment can crash Mono's drawing; a
-        ' hidden form paints nothing.
+        ' Hidden once loaded: the searches and Get In Line show their result boxes from their own
+        ' threads while the waits below pump the window's paints, and a hidden form paints nothing,
+        ' so the two never draw at once.
         browser.Hide()
         Return browser
     End Function
@@ -130,6 +129,27 @@ Public Module Harness
 
     Public Function StubNames(ByVal keep As Func(Of StubServer, Boolean)) As String()
         Return Servers.Where(keep).Select(Function(server) server.Value("hostname")).OrderBy(Function(name) name).ToArray()
+    End Function
+
+    ''' <summary>Records the thread of each change of a form's status text.</summary>
+    Public Function StatusSetters(ByVal form As Form) As List(Of Integer)
+        Dim threads As New List(Of Integer)
+        AddHandler Ctl(Of Label)(form, "scanning_status").TextChanged, Sub() threads.Add(Thread.CurrentThread.ManagedThreadId)
+        Return threads
+    End Function
+
+    Public Sub OnlyTheWindowsThread(ByVal threads As List(Of Integer))
+        Assert.NotEmpty(threads)
+        Assert.Equal({Thread.CurrentThread.ManagedThreadId}, threads.Distinct().ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' UDP sockets still connected to a stand-in game server, from /proc/net/udp; a query's socket
+    ''' is closed once its server has answered or timed out.
+    ''' </summary>
+    Public Function OpenQueries() As Integer
+        Dim ports As String() = Servers.Select(Function(server) ":" & server.Port.ToString("X4")).ToArray()
+        Return File.ReadAllLines("/proc/net/udp").Skip(1).Count(Function(line) ports.Contains(line.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)(2).Substring(8)))
     End Function
 End Module
 

@@ -25,7 +25,8 @@ Public Class ScanTests
 
     <Fact>
     Public Sub FavouritesListsTheServersOfFavsTxtInGreen()
-        Dim browser As Form1 = NewBrowser(Sub(dir) File.WriteAllLines(Path.Combine(dir, "favs.txt"), {"127.0.0.1:29903", "127.0.0.1:29906"}))
+        ' An entry that is not ip:port is passed over.
+        Dim browser As Form1 = NewBrowser(Sub(dir) File.WriteAllLines(Path.Combine(dir, "favs.txt"), {"127.0.0.1:29903", "server.example:29901", "127.0.0.1:29906"}))
 
         Scan(browser, "scan_favs")
 
@@ -63,6 +64,11 @@ Public Class ScanTests
 
             Scan(browser, "refresh_list")
             Assert.Equal(StubNames(Function(server) server.Value("hostname") <> "Delta Wetlands Locked"), Names(browser))
+
+            SelectOnly(browser)
+            Assert.Contains("No Servers Selected", InfoboxAfter(browser, "refresh_selected"))
+            Assert.True(Ctl(Of GroupBox)(browser, "filters_group").Enabled)
+            Assert.True(Ctl(Of GroupBox)(browser, "retrieve_masters_group").Enabled)
         Finally
             GameServers(delta) = New GameServer(Servers(delta))
         End Try
@@ -76,6 +82,8 @@ Public Class ScanTests
         Dim info As New Answer(Of serverinfo)(DialogResult.No,
             Sub(dialog)
                 Assert.Equal({"Fay", "Gus"}, Ctl(Of ListBox)(dialog, "si_playerlist").Items.Cast(Of Object)().Select(Function(item) item.ToString()).ToArray())
+                ' Delta sends its team ratio and spawn time as whole numbers.
+                Assert.Equal({"100", "15"}, {"si_teamratio", "si_spawntime"}.Select(Function(label) Ctl(Of Label)(dialog, label).Text).ToArray())
             End Sub)
 
         Click(browser, "server_info")
@@ -84,6 +92,15 @@ Public Class ScanTests
         For Each text As String In {"Delta Wetlands Locked", "127.0.0.1:16570", "Zatar Wetlands", "20/32", "Linux", "Conquest"}
             Assert.Contains(text, shown)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub FindAServerFetchesTheMasterList()
+        Dim browser As Form1 = NewBrowser()
+
+        Click(browser, "find_a_server")
+
+        Assert.Equal(Servers.Select(Function(server) server.Address).ToArray(), File.ReadAllLines(Path.Combine(Folder(browser), "battlefield2.gsl")))
     End Sub
 
     <Fact>
