@@ -858,7 +858,7 @@ Partial Public Class Form1
                 udp_socket.Close()
             End If
         End While
-        ' Every worker sets the status to Idle as it exits, on the window's thread.
+        ' Every worker sets the status to Idle as it exits, queued to the window's thread.
         listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
     End Sub
 
