@@ -811,8 +811,13 @@ Partial Public Class Form1
 
                 ' Start is just past the 7 characters of "ostname"; the length formula assumes
                 ' "ostname" is at position 1. For "ostnameXYZgamename" the start is 8 and the
-                ' length 11 - 8 = 3, giving "XYZ".
-                server_server_name = Mid(server_status_message, InStr(server_status_message, "ostname") + 7, (InStr(server_status_message, "gamename") - 8))
+                ' length 11 - 8 = 3, giving "XYZ". A reply without "gamename" gives a negative
+                ' length, and the Catch skips that server.
+                Try
+                    server_server_name = Mid(server_status_message, InStr(server_status_message, "ostname") + 7, (InStr(server_status_message, "gamename") - 8))
+                Catch
+                    Continue While
+                End Try
 
 
                 If server_server_name <> "" Then
