@@ -64,10 +64,7 @@ Public Class Quicklaunch
             Receive = New System.IO.StreamReader(Response.GetResponseStream(), System.Text.Encoding.Default)
         Catch
             MsgBox("Unable To Retrieve Server List")
-            Invoke(New MethodInvoker(Sub()
-                                         scanning_status.Text = "Idle"
-                                         ql_launch.Enabled = True
-                                     End Sub))
+            Invoke(New MethodInvoker(AddressOf scan_finished))
             Exit Sub
         End Try
 
@@ -110,10 +107,7 @@ Public Class Quicklaunch
             ' is not stopped at once.
             If stop_selected = True Then
                 stop_selected = False
-                Invoke(New MethodInvoker(Sub()
-                                             scanning_status.Text = "Idle"
-                                             ql_launch.Enabled = True
-                                         End Sub))
+                Invoke(New MethodInvoker(AddressOf scan_finished))
                 array_of_servers_count = 0
                 Exit Sub
             Else
@@ -248,10 +242,15 @@ next_server:
         MsgBox("No Servers Found")
 reset_scanner:
         array_of_servers_count = 0
-        Invoke(New MethodInvoker(Sub()
-                                     scanning_status.Text = "Idle"
-                                     ql_launch.Enabled = True
-                                 End Sub))
+        Invoke(New MethodInvoker(AddressOf scan_finished))
+    End Sub
+
+    ''' <summary>
+    ''' Run on the window's thread when a scan ends, however it ends: Go is available again.
+    ''' </summary>
+    Private Sub scan_finished()
+        scanning_status.Text = "Idle"
+        ql_launch.Enabled = True
     End Sub
 
     Private Sub ql_stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ql_stop.Click

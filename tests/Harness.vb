@@ -19,10 +19,7 @@ Public Module Harness
     Public Function NewBrowser(Optional ByVal prepare As Action(Of String) = Nothing) As Form1
         If GameServers Is Nothing Then
             GameServers = StandIns.StartGameServers(Servers)
-            Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
-            free.Start()
-            Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
-            free.Stop()
+            Dim port As Integer = FreePort()
             Dim web As New WebServer(Servers, Path.Combine(Here, "web"), port)
             WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", port)
             ' Each browser's update check leaves its response open, as one start per process may.
@@ -41,6 +38,15 @@ Public Module Harness
         ' so the two never draw at once.
         browser.Hide()
         Return browser
+    End Function
+
+    ''' <summary>A TCP port on this machine that nothing listens on.</summary>
+    Public Function FreePort() As Integer
+        Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+        Return port
     End Function
 
     Public Function Folder(ByVal browser As Form1) As String

@@ -95,10 +95,7 @@ Public Class SearchTests
     Public Sub QuicklaunchWithTheListServerDownSaysSo()
         NewBrowser()
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-        Dim closed As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        closed.Start()
-        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CType(closed.LocalEndpoint, IPEndPoint).Port)
-        closed.Stop()
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", FreePort())
         Try
             Dim quick As New Quicklaunch
             quick.Show()
