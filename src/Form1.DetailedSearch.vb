@@ -18,35 +18,35 @@ Partial Public Class Form1
         bByte(9) = 255
 
 
-        Dim a_saine As String
-        Dim a_sr As IO.StreamReader
+        Dim list_line As String
+        Dim list_reader As IO.StreamReader
 
 		Dim req As Net.HttpWebRequest = Net.HttpWebRequest.Create("http://192.168.0.6/bf2l/s_populated_ipp.txt")
 		req.KeepAlive = False
 		' If the list cannot be fetched, the scan stops before any thread is created.
 		Try
 			Dim res As Net.HttpWebResponse = req.GetResponse
-			a_sr = New IO.StreamReader(res.GetResponseStream, System.Text.Encoding.Default)
+			list_reader = New IO.StreamReader(res.GetResponseStream, System.Text.Encoding.Default)
 		Catch
 			MsgBox("Unable To Validate - Visit BF2L Homepage")
 			listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
 			Exit Sub
 		End Try
 
-		Dim ThreadCountVar As Integer
+		Dim number_of_threads As Integer
 		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Reading List Of Servers..."))
 		array_of_servers_count = 0
 		Do
-			a_saine = a_sr.ReadLine
+			list_line = list_reader.ReadLine
 			' Capacity grows from 2 to 6 to 14 elements (upper bound n*2+1), so ReDim Preserve
 			' runs rarely.
 			If array_of_servers Is Nothing OrElse array_of_servers_count >= array_of_servers.Length Then
 				ReDim Preserve array_of_servers(array_of_servers_count * 2 + 1)
 			End If
-			array_of_servers(array_of_servers_count) = a_saine
+			array_of_servers(array_of_servers_count) = list_line
 			array_of_servers_count = array_of_servers_count + 1
-		Loop Until a_saine Is Nothing
-		a_sr.Close()
+		Loop Until list_line Is Nothing
+		list_reader.Close()
 		' Three lines give a count of 4 and a length of 5, with the last two entries Nothing.
 		' Those fail in the parse below and are skipped.
 		ReDim Preserve array_of_servers(array_of_servers_count)
@@ -62,7 +62,7 @@ Partial Public Class Form1
 		End While
 
 		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Scanning Servers..."))
-		ThreadCountVar = total_query_threads
+		number_of_threads = total_query_threads
 		' array_of_servers_count is reused as the shared next-server index, so it must be 0 before
 		' any thread starts.
 		array_of_servers_count = 0
@@ -98,11 +98,11 @@ Partial Public Class Form1
 
 		' Starts total_query_threads workers; a value of 0 or less starts none. DetailedScanThread
 		' keeps only the last one.
-		While (ThreadCountVar > 0)
+		While (number_of_threads > 0)
 			DetailedScanThread = New Threading.Thread(AddressOf DetailedScannerThread)
 			DetailedScanThread.Start()
 
-			ThreadCountVar = ThreadCountVar - 1
+			number_of_threads = number_of_threads - 1
 		End While 'have it create X threads, based on amount requested in options
 
 	End Sub
@@ -110,117 +110,116 @@ Partial Public Class Form1
 		While (array_of_servers_count < array_of_servers.Length And stop_selected = False)
 			listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = ("Scanning " & array_of_servers_count & " of " & array_of_servers.Length)))
 			mut.WaitOne()
-			Dim a, c As Integer
-			Dim ipd As Net.IPEndPoint
-			Dim b, d As Long
-			Dim e, h, z, movement_obstacle As String
-            Dim g As bb_messagebox
-            Dim iRset(), zByte() As Byte
-            Dim empty_slots, maximum_slots As Integer
-            Dim sv_name, taboo_server_name As String
+			Dim free_spots As Integer
+			Dim server_end_point As Net.IPEndPoint
+			Dim endtime As Long
+			Dim ping_time, server_info, server_ip, map_name As String
+            Dim msg_box As bb_messagebox
+            Dim received_bytes(), clean_bytes() As Byte
+            Dim num_players, max_players As Integer
+            Dim server_name As String
             ' Copying the counter and bumping it under mut gives each thread its own index. The
             ' loop test above runs outside the lock, so an index can pass the end; GetValue then
             ' throws inside the Try and the entry is skipped.
-            Dim removedScanningText As Integer = array_of_servers_count
+            Dim server_index As Integer = array_of_servers_count
 			array_of_servers_count += 1
             mut.ReleaseMutex()
-            Dim strarrayofserv, ServerPort As String
+            Dim server_ip_port, server_port As String
             Dim IPAddr As System.Net.IPAddress
             Dim SPortNum As Integer
             Try
-				strarrayofserv = full_search_server_array.GetValue(removedScanningText)
+				server_ip_port = full_search_server_array.GetValue(server_index)
 				' Everything after the first colon is the port and everything before it is the
 				' address. A line with no colon makes Left get length -1, which throws and skips
 				' the line.
-				ServerPort = Microsoft.VisualBasic.Right(strarrayofserv, Len(strarrayofserv) - InStr(strarrayofserv, ":"))
-				z = Microsoft.VisualBasic.Left(strarrayofserv, InStr(strarrayofserv, ":") - 1)
-				SPortNum = CInt(ServerPort)
-				IPAddr = Net.IPAddress.Parse(z)
-				ipd = New Net.IPEndPoint(IPAddr, SPortNum)
+				server_port = Microsoft.VisualBasic.Right(server_ip_port, Len(server_ip_port) - InStr(server_ip_port, ":"))
+				server_ip = Microsoft.VisualBasic.Left(server_ip_port, InStr(server_ip_port, ":") - 1)
+				SPortNum = CInt(server_port)
+				IPAddr = Net.IPAddress.Parse(server_ip)
+				server_end_point = New Net.IPEndPoint(IPAddr, SPortNum)
 			Catch
 				Continue While
 			End Try
 
             ' ReDim with upper bound 3000 gives 3001 bytes; Receive reads at most 3000.
-            ReDim iRset(3000)
+            ReDim received_bytes(3000)
 
-            Dim s As New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Dgram, Net.Sockets.ProtocolType.Udp)
+            Dim udp_socket As New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Dgram, Net.Sockets.ProtocolType.Udp)
             ' Connecting the UDP socket sets the default peer, so Send needs no endpoint and
             ' replies from other hosts are not counted in Available.
-            s.Connect(ipd)
-            s.Send(bByte, 0, bByte.Length, Net.Sockets.SocketFlags.None)
+            udp_socket.Connect(server_end_point)
+            udp_socket.Send(bByte, 0, bByte.Length, Net.Sockets.SocketFlags.None)
 
-            Dim thredint As Integer = 0
+            Dim loopcount As Integer = 0
             Dim starttime As Long = Now.Ticks
 			Dim counter As Integer = 0
 
 			' Polls every server_check_interval ms until server_timeout ms have passed: 50 and
 			' 1000 allow up to 20 polls. With an interval of 0 the loop ends only when data
 			' arrives.
-			While s.Available = 0 And thredint < server_timeout
+			While udp_socket.Available = 0 And loopcount < server_timeout
                 Threading.Thread.Sleep(server_check_interval)
-                thredint = thredint + server_check_interval
+                loopcount = loopcount + server_check_interval
 				counter = counter + 1
 			End While
 
-			If s.Available Then
+			If udp_socket.Available Then
 				Try
-					s.Receive(iRset, 0, 3000, Net.Sockets.SocketFlags.None)
+					udp_socket.Receive(received_bytes, 0, 3000, Net.Sockets.SocketFlags.None)
 				Catch
-					s.Close()
+					udp_socket.Close()
 					Continue While
 				End Try
-                b = Now.Ticks : If (b - starttime) = 0 Then e = 0 Else e = (b - starttime) / 10000
-                ' e now holds the poll count, so the ping shown is polls times server_check_interval,
-                ' as in the server list: 4 polls of 5 ms display 20.
-                e = counter
-                Dim arrjk As Integer = 0
-				Dim charint As Integer = 0
-				ReDim zByte(iRset.Length)
-				s.Close()
+                endtime = Now.Ticks : If (endtime - starttime) = 0 Then ping_time = 0 Else ping_time = (endtime - starttime) / 10000
+                ' ping_time now holds the poll count, so the ping shown is polls times
+                ' server_check_interval, as in the server list: 4 polls of 5 ms display 20.
+                ping_time = counter
+                Dim clean_pos As Integer = 0
+				Dim pos As Integer = 0
+				ReDim clean_bytes(received_bytes.Length)
+				udp_socket.Close()
 				Dim map_size As Double
 				Try
 					' The text starts at the first byte equal to 111. Anything before it is
 					' ignored.
-					Do Until charint >= iRset.Length OrElse iRset(charint) = 111
-						charint = charint + 1
+					Do Until pos >= received_bytes.Length OrElse received_bytes(pos) = 111
+						pos = pos + 1
 					Loop
 					' Zero bytes are dropped, so keys and values run together. Each Mid below
 					' starts after its key's length: "numplayers" is 10, so for
 					' "numplayers12maxplayers64gamemode" the value is 12.
-					Do Until charint >= iRset.Length
-						If iRset(charint) > 0 Then
-							zByte(arrjk) = iRset(charint)
-							arrjk = arrjk + 1
+					Do Until pos >= received_bytes.Length
+						If received_bytes(pos) > 0 Then
+							clean_bytes(clean_pos) = received_bytes(pos)
+							clean_pos = clean_pos + 1
 						End If
-						charint = charint + 1
+						pos = pos + 1
 					Loop
-					h = Trim(System.Text.Encoding.ASCII.GetString(zByte))
-					taboo_server_name = Mid(h, InStr(h, "ostname") + 7, InStr(h, "gamename") - 8)
+					server_info = Trim(System.Text.Encoding.ASCII.GetString(clean_bytes))
+					server_name = Mid(server_info, InStr(server_info, "ostname") + 7, InStr(server_info, "gamename") - 8)
 					' An empty name means the reply could not be used, and the server is not
 					' considered further.
-					If Not taboo_server_name = "" Then
-						empty_slots = CInt(Mid(h, InStr(h, "numplayers") + 10, (InStr(h, "maxplayers") - InStr(h, "numplayers") - 10)))
-						maximum_slots = CInt(Mid(h, InStr(h, "maxplayers") + 10, InStr(h, "gamemode") - InStr(h, "maxplayers") - 10))
-						map_size = CDbl((Mid((h), InStr(h, "bf2_mapsize") + 11, ((InStr(h, "bf2_globalunlocks")) - InStr(h, "bf2_mapsize")) - 11)))
-						movement_obstacle = Mid((h), InStr(h, "mapname") + 7, InStr(h, "gametype") - InStr(h, "mapname") - 7)
+					If Not server_name = "" Then
+						num_players = CInt(Mid(server_info, InStr(server_info, "numplayers") + 10, (InStr(server_info, "maxplayers") - InStr(server_info, "numplayers") - 10)))
+						max_players = CInt(Mid(server_info, InStr(server_info, "maxplayers") + 10, InStr(server_info, "gamemode") - InStr(server_info, "maxplayers") - 10))
+						map_size = CDbl((Mid(server_info, InStr(server_info, "bf2_mapsize") + 11, ((InStr(server_info, "bf2_globalunlocks")) - InStr(server_info, "bf2_mapsize")) - 11)))
+						map_name = Mid(server_info, InStr(server_info, "mapname") + 7, InStr(server_info, "gametype") - InStr(server_info, "mapname") - 7)
 						' Spaces become underscores and the name is proper-cased, so it has the
 						' same form as the selected map at the Case Else.
-						movement_obstacle = StrConv(movement_obstacle.Replace(" ", "_"), vbProperCase)
+						map_name = StrConv(map_name.Replace(" ", "_"), vbProperCase)
 					End If
 				Catch
 					Continue While
 				End Try
-                If Not taboo_server_name = "" Then
-					' empty_slots holds the numplayers value, so c is maxplayers minus numplayers:
-					' 64 and 12 give 52.
-					c = maximum_slots - empty_slots
+                If Not server_name = "" Then
+					' free_spots is maxplayers minus numplayers: 64 and 12 give 52.
+					free_spots = max_players - num_players
 
-                    Dim opensp, minplayers As Integer
+                    Dim min_free_spots, minplayers As Integer
                     minplayers = Me.ql_t_minplayers.Value
-                    opensp = Me.ql_t_openspots.Value
-                    If empty_slots >= minplayers Then
-                        If c >= opensp Then
+                    min_free_spots = Me.ql_t_openspots.Value
+                    If num_players >= minplayers Then
+                        If free_spots >= min_free_spots Then
                             ' A "0" in a size box excludes that size. Sizes other than 16, 32 and
                             ' 64 always pass.
                             If Not ((qf_mapsize_l.Text = "0") And (map_size = 64)) Then
@@ -229,17 +228,17 @@ Partial Public Class Form1
                                         Select Case qf_maps.Text
                                             Case "Likes Only"
                                                 ' The lists hold lower-case names.
-                                                If InStr(maps_l, LCase(movement_obstacle)) > 0 Then GoTo found_match Else Continue While
+                                                If InStr(maps_l, LCase(map_name)) > 0 Then GoTo found_match Else Continue While
                                             Case "All Except Dislikes"
                                                 ' Matches when the map name appears in either the
                                                 ' liked or the "o" list.
-                                                If InStr(maps_l & maps_o, LCase(movement_obstacle)) > 0 Then GoTo found_match Else Continue While
+                                                If InStr(maps_l & maps_o, LCase(map_name)) > 0 Then GoTo found_match Else Continue While
                                             Case "All"
                                                 GoTo found_match
                                             Case Else
                                                 ' Otherwise only the exact map picked in the combo
                                                 ' box matches; a match falls through to found_match.
-                                                If Not movement_obstacle = StrConv(qf_maps.Text.Replace(" ", "_"), vbProperCase) Then Continue While
+                                                If Not map_name = StrConv(qf_maps.Text.Replace(" ", "_"), vbProperCase) Then Continue While
                                         End Select
 found_match:
                                         ' mut3 lets only one thread show a dialog at a time.
@@ -252,14 +251,14 @@ found_match:
                                             Exit Sub
                                         End If
 
-                                        g = New bb_messagebox
-                                        g.server_found_message.Text = "server Match found!"
-                                        g.server_found_text.Text = "Server: " & taboo_server_name & vbLf & "Ping: " & (CDbl(e) * server_check_interval)
-                                        g.return_string.Text = h
+                                        msg_box = New bb_messagebox
+                                        msg_box.server_found_message.Text = "server Match found!"
+                                        msg_box.server_found_text.Text = "Server: " & server_name & vbLf & "Ping: " & (CDbl(ping_time) * server_check_interval)
+                                        msg_box.return_string.Text = server_info
                                         ' ShowDialog returns a DialogResult; 6 is Yes and 2 is
                                         ' Cancel. Both set stop_selected, which ends every
                                         ' thread's loop at its next check.
-                                        Dim JoinSelected As String = CInt(g.ShowDialog)
+                                        Dim JoinSelected As String = CInt(msg_box.ShowDialog)
                                         If (CDbl(JoinSelected) = 6) Then
                                             stop_selected = True
                                             array_of_servers_count = 0
@@ -279,7 +278,7 @@ found_match:
                     End If
 				End If
 			Else
-				s.Close()
+				udp_socket.Close()
 			End If
 		End While
 		listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
