@@ -24,18 +24,16 @@ Public Class Quicklaunch
     Public temp_retries As Integer
 
     Private Sub ql_launch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ql_launch.Click
-        With bByte
-            bByte(0) = 254
-            bByte(1) = 253
-            bByte(2) = 0
-            bByte(3) = 126
-            bByte(4) = 55
-            bByte(5) = 42
-            bByte(6) = 0
-            bByte(7) = 255
-            bByte(8) = 255
-            bByte(9) = 255
-        End With
+        bByte(0) = 254
+        bByte(1) = 253
+        bByte(2) = 0
+        bByte(3) = 126
+        bByte(4) = 55
+        bByte(5) = 42
+        bByte(6) = 0
+        bByte(7) = 255
+        bByte(8) = 255
+        bByte(9) = 255
 
         ' The list download and scan run off the UI thread, and SQInitialize starts the scanner
         ' once the list is built. Go stays off until the scan ends, so two scans never share the
@@ -95,9 +93,9 @@ Public Class Quicklaunch
 
     Public Sub SQScanner()
         Dim counter, temp_data_index As Integer
-        Dim rcvB(), tempB() As Byte
-        Dim servData As String
-        Dim RIGHT, LEFT, gametype, mapname, hostport, numplayers, maxplayers, temp_ping, servname As String
+        Dim received_bytes(), clean_bytes() As Byte
+        Dim port_text As String
+        Dim server_address, ip_text, map_size, mapname, hostport, numplayers, maxplayers, temp_ping, servname As String
 
         ' array_of_servers_count is set back to 0 on every exit, so the next Go starts at the
         ' first server.
@@ -111,17 +109,17 @@ Public Class Quicklaunch
                 array_of_servers_count = 0
                 Exit Sub
             Else
-                RIGHT = array_of_servers(array_of_servers_count)
+                server_address = array_of_servers(array_of_servers_count)
                 ' Each line must be "address:port". The text after the first colon is the port and
                 ' the text before it is the address. A line that is not, such as a blank one, is
                 ' skipped.
                 Dim servPort As Integer
                 Dim servIP As System.Net.IPAddress
                 Try
-                    servData = Strings.Right(RIGHT, Len(RIGHT) - InStr(RIGHT, ":"))
-                    LEFT = Strings.Left(RIGHT, InStr(RIGHT, ":") - 1)
-                    servPort = CInt(servData)
-                    servIP = System.Net.IPAddress.Parse(LEFT)
+                    port_text = Strings.Right(server_address, Len(server_address) - InStr(server_address, ":"))
+                    ip_text = Strings.Left(server_address, InStr(server_address, ":") - 1)
+                    servPort = CInt(port_text)
+                    servIP = System.Net.IPAddress.Parse(ip_text)
                 Catch ex As Exception
                     GoTo next_server
                 End Try
@@ -132,7 +130,7 @@ Public Class Quicklaunch
                 Dim pTo As IPEndPoint
                 Dim end_time_temp As Long
                 Dim start_time_temp As Long
-                ReDim rcvB(3000)
+                ReDim received_bytes(3000)
                 sServer = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
                 pTo = New IPEndPoint(servIP, servPort)
                 sServer.Connect(pTo)
@@ -149,7 +147,7 @@ Public Class Quicklaunch
                 End While
                 If sServer.Available <> 0 Then
                     Try
-                        sServer.Receive(rcvB, 0, 3000, SocketFlags.None)
+                        sServer.Receive(received_bytes, 0, 3000, SocketFlags.None)
                     Catch ex As Exception
                         sServer.Close()
                         GoTo next_server
@@ -166,26 +164,26 @@ Public Class Quicklaunch
                     End If
                     temp_data_index = 0
                     counter = 0
-                    ReDim tempB(rcvB.Length)
+                    ReDim clean_bytes(received_bytes.Length)
                     ' Bytes before the first 111 are skipped. A reply without one moves on to the
                     ' next server.
-                    While counter < rcvB.Length AndAlso rcvB(counter) <> 111
+                    While counter < received_bytes.Length AndAlso received_bytes(counter) <> 111
                         counter += 1
                     End While
-                    If counter >= rcvB.Length Then
+                    If counter >= received_bytes.Length Then
                         GoTo next_server
                     End If
-                    While counter < rcvB.Length
+                    While counter < received_bytes.Length
                         ' Zero bytes are dropped, so each field's value is cut out by the position
                         ' of the key that follows it.
-                        If rcvB(counter) > 0 Then
-                            tempB(temp_data_index) = rcvB(counter)
+                        If received_bytes(counter) > 0 Then
+                            clean_bytes(temp_data_index) = received_bytes(counter)
                             temp_data_index += 1
                         End If
                         counter += 1
                     End While
 
-                    Dim temp_server_data As String = Trim(System.Text.Encoding.ASCII.GetString(tempB))
+                    Dim temp_server_data As String = Trim(System.Text.Encoding.ASCII.GetString(clean_bytes))
 
                     ' A reply that lacks a key, or has a value that is not a number, moves on to the
                     ' next server.
@@ -193,7 +191,7 @@ Public Class Quicklaunch
                         servname = Mid(temp_server_data, InStr(temp_server_data, "ostname") + 7, InStr(temp_server_data, "gamename") - 8)
                         'start verifying server 
                         If servname <> "" Then
-                            gametype = Mid(temp_server_data, InStr(temp_server_data, "bf2_mapsize") + 11, InStr(temp_server_data, "bf2_globalunlocks") - InStr(temp_server_data, "bf2_mapsize") - 11)
+                            map_size = Mid(temp_server_data, InStr(temp_server_data, "bf2_mapsize") + 11, InStr(temp_server_data, "bf2_globalunlocks") - InStr(temp_server_data, "bf2_mapsize") - 11)
                             mapname = Mid(temp_server_data, InStr(temp_server_data, "mapname") + 7, InStr(temp_server_data, "gametype") - InStr(temp_server_data, "mapname") - 7)
                             Dim temp_mapname, new_mapname As String
                             temp_mapname = mapname.Replace("_", " ")
