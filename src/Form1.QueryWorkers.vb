@@ -55,9 +55,9 @@ Partial Public Class Form1
     ''' reply into one list row. Servers that don't answer or can't be parsed get no row.
     ''' </summary>
     Sub ReceiveMessages()
-        Dim bytes2 As Byte()
-        Dim tempstring As String
-        Dim localEP As IPEndPoint
+        Dim clean_bytes As Byte()
+        Dim server_ip_port As String
+        Dim server_end_point As IPEndPoint
         Dim nowmsecondsandtics As Long
         Dim server_index As Integer
 
@@ -77,18 +77,17 @@ Partial Public Class Form1
             ' claim indexes past the last server. Indexes beyond the array are skipped here and
             ' the empty trailing slot at the empty-string check below.
             If server_index > array_of_servers.Length - 1 Then Continue While
-            tempstring = array_of_servers(server_index)
-            Dim server_ip_port As String
-            Dim server_port As String = Strings.Right(tempstring, Len(tempstring) - InStr(tempstring, ":"))  ' Contains port of server
+            server_ip_port = array_of_servers(server_index)
+            Dim server_port As String = Strings.Right(server_ip_port, Len(server_ip_port) - InStr(server_ip_port, ":"))  ' Contains port of server
             Dim server_ip As String
-            If tempstring = "" Then Continue While
-            Dim PORT1 As Integer
-            Dim address2 As IPAddress
+            If server_ip_port = "" Then Continue While
+            Dim port_number As Integer
+            Dim server_address As IPAddress
             ' An entry that is not ip:port, such as a favourite entered as a host name, is skipped.
             Try
-                server_ip = Strings.Left(tempstring, InStr(tempstring, ":") - 1)         'ip of server
-                PORT1 = CInt(server_port)
-                address2 = IPAddress.Parse(server_ip)
+                server_ip = Strings.Left(server_ip_port, InStr(server_ip_port, ":") - 1)         'ip of server
+                port_number = CInt(server_port)
+                server_address = IPAddress.Parse(server_ip)
             Catch
                 Continue While
             End Try
@@ -98,13 +97,12 @@ Partial Public Class Form1
             ' Puts Information from server into bytes and then trims bytes to only useful info
             Dim UDPSock As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
             Dim bytes() As Byte
-            Dim intCounter As Integer
             Dim loopcount As Integer
             Dim nowtics As Long
             Dim this_counter As Integer
 
-            localEP = New IPEndPoint(address2, PORT1)
-            UDPSock.Connect(localEP)
+            server_end_point = New IPEndPoint(server_address, port_number)
+            UDPSock.Connect(server_end_point)
             UDPSock.Send(bByte, 0, bByte.Length, SocketFlags.None)
 
             loopcount = 0
@@ -132,7 +130,6 @@ Partial Public Class Form1
                 End Try
                 nowmsecondsandtics = Now.Ticks
                 Dim ping_time As String
-                Dim iprecv As IPEndPoint
                 If nowmsecondsandtics - nowtics = 0 Then
                     ping_time = 0
                 Else
@@ -150,7 +147,7 @@ Partial Public Class Form1
                     x = 0
                     y = 0
 
-                    ReDim bytes2(bytes.Length)
+                    ReDim clean_bytes(bytes.Length)
                     ' Skips every byte before the first one equal to 111. If there is none,
                     ' nothing is copied and the server name comes out empty.
                     While y < bytes.Length AndAlso bytes(y) <> 111
@@ -161,13 +158,13 @@ Partial Public Class Form1
                         ' values run together. Each value is then found as the text between its
                         ' key and the next key.
                         If bytes(y) > 0 Then
-                            bytes2(x) = bytes(y)
+                            clean_bytes(x) = bytes(y)
                             x = x + 1
                         End If
                     Next
 
                     Dim server_info As String
-                    server_info = Trim(Encoding.ASCII.GetString(bytes2))
+                    server_info = Trim(Encoding.ASCII.GetString(clean_bytes))
                     server_info = server_info.Replace("\", "")
                     server_name = Mid(server_info, InStr(server_info, "ostname") + 7, InStr(server_info, "gamename") - 8)
 
@@ -371,7 +368,7 @@ Partial Public Class Form1
         If listview1.SelectedItems.Count = 0 Then
             Dim infobox As New infobox
             infobox.info_message.Text = "No Servers Selected"
-            Dim infobox_show As String = infobox.ShowDialog
+            infobox.ShowDialog()
             infobox.Dispose()
             Exit Sub
         End If
@@ -380,7 +377,6 @@ Partial Public Class Form1
         retrieve_masters_group.Enabled = False
         procedure_running = "rs"
 
-        Dim text_encoding As UnicodeEncoding = New UnicodeEncoding()
         Dim server_string As String
         stop_selected = False
         bByte(0) = &H5C
@@ -432,7 +428,6 @@ Partial Public Class Form1
     ''' cleared; only servers that reply come back.
     ''' </summary>
     Private Sub refresh_list_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refresh_list.Click
-        Dim text_encoding As UnicodeEncoding = New UnicodeEncoding()
         Dim server_string As String
         stop_selected = False 'Allows threads to run
         procedure_running = "rl"
