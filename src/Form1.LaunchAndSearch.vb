@@ -16,27 +16,26 @@ Partial Public Class Form1
     ''' the full list and temp.txt with only this batch.
     ''' </summary>
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
-        Dim addmanuale As New manually_add
-        Dim addmanuale_ret As String
+        Dim add_manually As New manually_add
+        Dim add_manually_ret As String
         Dim address As String
 
-        addmanuale_ret = addmanuale.ShowDialog()
+        add_manually_ret = add_manually.ShowDialog()
 
         ' ShowDialog returns a DialogResult, and 2 is Cancel.
-        If CDbl(addmanuale_ret) = 2 Then
+        If CDbl(add_manually_ret) = 2 Then
             Exit Sub
         End If
-        address = addmanuale.manually_add_entry.Text
+        address = add_manually.manually_add_entry.Text
 
-        addmanuale.Dispose()
+        add_manually.Dispose()
 
         If address = "" Then
-            Dim aa As New infobox
-            aa.info_message.Text = "Nothing Entered"
-            Dim aa_ret As String
-            aa_ret = aa.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "Nothing Entered"
+            infobox.ShowDialog()
 
-            aa.Dispose()
+            infobox.Dispose()
 
             Exit Sub
         End If
@@ -75,15 +74,15 @@ Partial Public Class Form1
             Shell(application_path & "gslist.exe " & command_line, AppWinStyle.Hide, True)
 
             Dim list_of_servers As String
-            Dim fielder3 As StreamReader
+            Dim gsl_count_reader As StreamReader
 
-            fielder3 = New StreamReader(application_path & "battlefield2.gsl")
+            gsl_count_reader = New StreamReader(application_path & "battlefield2.gsl")
             server_count = 0
 
             ' Both passes take only non-empty lines, so the second stores no more than the first
             ' counted.
             Do
-                list_of_servers = fielder3.ReadLine()
+                list_of_servers = gsl_count_reader.ReadLine()
 
                 If list_of_servers <> "" Then
                     server_count = server_count + 1
@@ -91,16 +90,15 @@ Partial Public Class Form1
 
             Loop Until (list_of_servers Is Nothing)
 
-            fielder3.Close()
+            gsl_count_reader.Close()
 
 
             If server_count = 0 Then
-                Dim aa As New infobox
-                aa.info_message.Text = "No Servers Found"
-                Dim aa_ret As String
-                aa_ret = aa.ShowDialog
+                Dim infobox As New infobox
+                infobox.info_message.Text = "No Servers Found"
+                infobox.ShowDialog()
 
-                aa.Dispose()
+                infobox.Dispose()
 
                 Exit Sub
             End If
@@ -110,13 +108,13 @@ Partial Public Class Form1
             ReDim temp_array(server_count)
 
 
-            Dim fielder4 As StreamReader
+            Dim gsl_reader As StreamReader
 
-            fielder4 = New StreamReader(application_path & "battlefield2.gsl")
+            gsl_reader = New StreamReader(application_path & "battlefield2.gsl")
             server_count = 0
 
             Do
-                list_of_servers = fielder4.ReadLine()
+                list_of_servers = gsl_reader.ReadLine()
 
                 If list_of_servers <> "" Then
                     temp_array(server_count) = list_of_servers
@@ -126,52 +124,51 @@ Partial Public Class Form1
 
             Loop Until (list_of_servers Is Nothing)
 
-            fielder4.Close()
+            gsl_reader.Close()
         End If
 
         ' Drops the last slot, which both the name search and the address entry leave empty. With
         ' 3 servers the upper bound goes from 3 to 2.
         ReDim Preserve temp_array(temp_array.GetUpperBound(0) - 1)
 
-        For Each aa As String In temp_array
+        For Each entry As String In temp_array
 
             ' An entry counts as present only if it equals a stored favourite.
-            If Array.IndexOf(favs_array, aa) < 0 Then
+            If Array.IndexOf(favs_array, entry) < 0 Then
                 ' The count is raised before the store, so index 0 of favs_array is never written
                 ' here.
                 favs_array_count = favs_array_count + 1
-                favs_array(favs_array_count) = aa
-                favs_array_string = favs_array_string & aa
+                favs_array(favs_array_count) = entry
+                favs_array_string = favs_array_string & entry
             End If
         Next
         write_favs()
 
 
-        Dim fielder2 As StreamWriter
+        Dim temp_writer As StreamWriter
 
         ' temp.txt holds only the servers from this call and is replaced on every add.
-        fielder2 = File.CreateText(application_path & "temp.txt")
+        temp_writer = File.CreateText(application_path & "temp.txt")
 
         Dim servers_added As Integer
 
         servers_added = 0
 
-        For Each aa As String In temp_array
-            If aa <> "" Then
+        For Each entry As String In temp_array
+            If entry <> "" Then
                 servers_added = servers_added + 1
-                fielder2.WriteLine(aa)
+                temp_writer.WriteLine(entry)
             End If
         Next
 
-        fielder2.Close()
+        temp_writer.Close()
 
-        Dim xd As New infobox
-        xd.Text = "Servers Added"
-        xd.info_message.Text = servers_added & " servers added to favourites. Refresh Favorites to view"
-        xd.PictureBox1.Visible = False
-        Dim xd_ret As String
-        xd_ret = xd.ShowDialog
-        xd.Dispose()
+        Dim added_box As New infobox
+        added_box.Text = "Servers Added"
+        added_box.info_message.Text = servers_added & " servers added to favourites. Refresh Favorites to view"
+        added_box.PictureBox1.Visible = False
+        added_box.ShowDialog()
+        added_box.Dispose()
 
     End Sub
 
@@ -186,28 +183,26 @@ Partial Public Class Form1
 
         Dim server_item As ListViewItem
         Dim selected_listviewitem As ListView.SelectedListViewItemCollection
-        Dim passworder As String
+        Dim password As String
 
         selected_listviewitem = listview1.SelectedItems
 
         If selected_listviewitem.Count = 0 Then
-            Dim gg As New infobox
-            gg.info_message.Text = "No Servers Selected"
-            Dim gg_ret As String
-            gg_ret = gg.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "No Servers Selected"
+            infobox.ShowDialog()
 
-            gg.Dispose()
+            infobox.Dispose()
 
             Exit Sub
         End If
 
         If selected_listviewitem.Count > 1 Then
-            Dim nn As New infobox
-            nn.info_message.Text = "Multiple Servers Selected"
-            Dim nn_ret As String
-            nn_ret = nn.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "Multiple Servers Selected"
+            infobox.ShowDialog()
 
-            nn.Dispose()
+            infobox.Dispose()
 
             Exit Sub
         End If
@@ -242,12 +237,11 @@ Partial Public Class Form1
 
         ' InstallDir is Nothing when neither key was read, and Nothing compares equal to "" in VB.
         If InstallDir = "" Then
-            Dim ff As New infobox
-            ff.info_message.Text = "Battlefield 2 Not Found"
-            Dim ff_ret As String
-            ff_ret = ff.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "Battlefield 2 Not Found"
+            infobox.ShowDialog()
 
-            ff.Dispose()
+            infobox.Dispose()
 
             Exit Sub
         Else
@@ -262,12 +256,11 @@ Partial Public Class Form1
         If Not IPAddress.TryParse(Trim(server_item.SubItems(3).Text), join_address) _
             OrElse Not Integer.TryParse(Trim(server_item.SubItems(2).Text), join_port) _
             OrElse join_port < IPEndPoint.MinPort OrElse join_port > IPEndPoint.MaxPort Then
-            Dim ia As New infobox
-            ia.info_message.Text = "Invalid Server Address"
-            Dim ia_ret As String
-            ia_ret = ia.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "Invalid Server Address"
+            infobox.ShowDialog()
 
-            ia.Dispose()
+            infobox.Dispose()
 
             Exit Sub
         End If
@@ -282,7 +275,7 @@ Partial Public Class Form1
             ' DialogResult 1 is OK; any other result cancels the launch.
             If CDbl(enter_password_ret) = 1 Then
 
-                passworder = enter_password.password_entered.Text
+                password = enter_password.password_entered.Text
                 enter_password.Dispose()
             Else
                 enter_password.Dispose()
@@ -294,16 +287,15 @@ Partial Public Class Form1
 
         Try
             ChDir(InstallDir)
-            ' passworder is Nothing when no prompt was shown, which concatenates as an empty
+            ' password is Nothing when no prompt was shown, which concatenates as an empty
             ' string. Wait is False, so the form does not block while the game runs.
-            Shell(InstallDir & "bf2.exe +menu 1 +fullscreen 1 +joinServer " & join_address.ToString() & " +password " & passworder & " +port " & join_port.ToString() & " " & Trim(custom_launch_paramaters.Text), AppWinStyle.NormalFocus, False)
+            Shell(InstallDir & "bf2.exe +menu 1 +fullscreen 1 +joinServer " & join_address.ToString() & " +password " & password & " +port " & join_port.ToString() & " " & Trim(custom_launch_paramaters.Text), AppWinStyle.NormalFocus, False)
         Catch
-            Dim gg As New infobox
-            gg.info_message.Text = "Battlefield 2 Not Found"
-            Dim gg_ret As String
-            gg_ret = gg.ShowDialog
+            Dim infobox As New infobox
+            infobox.info_message.Text = "Battlefield 2 Not Found"
+            infobox.ShowDialog()
 
-            gg.Dispose()
+            infobox.Dispose()
 
         End Try
 
@@ -618,8 +610,7 @@ Partial Public Class Form1
         Catch
             Dim no_connection_msgbox As New infobox
             no_connection_msgbox.info_message.Text = "Unable To Validate" + Chr(10) + Chr(10) + "Please ensure you are connected to the internet"
-            Dim no_connection_msgbox_ret As String
-            no_connection_msgbox_ret = no_connection_msgbox.ShowDialog()
+            no_connection_msgbox.ShowDialog()
             no_connection_msgbox.Dispose()
             Exit Sub
         End Try
@@ -710,7 +701,7 @@ Partial Public Class Form1
 
             Try
                 Dim server_ip As String
-                server_ip = CType(full_search_server_array(server_count_number), String)
+                server_ip = full_search_server_array(server_count_number)
                 ' For a 12-character entry with the colon at position 8, the port is the last 4
                 ' characters and the host the first 7. Entries without a colon, including the
                 ' Nothing slots, make Left throw on a negative length, and a bad port or address
@@ -718,7 +709,7 @@ Partial Public Class Form1
                 ip_port = Microsoft.VisualBasic.Right(server_ip, Len(server_ip) - InStr(server_ip, ":"))
                 ip = Microsoft.VisualBasic.Left(server_ip, (InStr(server_ip, ":") - 1))
 
-                port = CType(ip_port, Integer)
+                port = ip_port
 
                 ip_address = IPAddress.Parse(ip)
             Catch
@@ -732,7 +723,7 @@ Partial Public Class Form1
             ' Connect on a UDP socket only fixes the default remote endpoint, so Send and Receive
             ' need no address and datagrams from other sources are not delivered.
             udp_socket.Connect(server_end_point)
-            udp_socket.Send((bByte), 0, bByte.Length, SocketFlags.None)
+            udp_socket.Send(bByte, 0, bByte.Length, SocketFlags.None)
 
             loopCount = 0
             requestStartTick = Now.Ticks
@@ -751,7 +742,7 @@ Partial Public Class Form1
             If udp_socket.Available <> 0 Then
 
                 Try
-                    udp_socket.Receive((receivedByte), 0, 3000, SocketFlags.None)
+                    udp_socket.Receive(receivedByte, 0, 3000, SocketFlags.None)
                 Catch
                     udp_socket.Close()
                     Continue While
@@ -835,20 +826,20 @@ Partial Public Class Form1
                     msg_box.server_found_text.Text = "Server: " & server_server_name & ControlChars.Lf & "Ping: " & requestPing
                     msg_box.return_string.Text = server_status_message
 
-                    Dim msg_box_ret1 As String
+                    Dim msg_box_ret As String
 
-                    msg_box_ret1 = msg_box.ShowDialog
+                    msg_box_ret = msg_box.ShowDialog
 
                     ' DialogResult 6 is Yes and 2 is Cancel. Either sets stop_selected, which ends
                     ' every worker at its next loop check.
-                    If msg_box_ret1 = 6 Then
+                    If msg_box_ret = 6 Then
                         stop_selected = True
                         array_of_servers_count = 0
                         listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                         MsgBox("Launch")
                     End If
 
-                    If msg_box_ret1 = 2 Then
+                    If msg_box_ret = 2 Then
                         stop_selected = True
                         array_of_servers_count = 0
                         listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
