@@ -11,12 +11,12 @@ Partial Public Class Form1
         listview1.Items.CopyTo(collection, 0)
         listview1.BeginUpdate()                                                                ' Start updating the listview
         Dim i As ListViewItem                                                                  ' Declares some local variables
-        Dim qv_a As Integer
-        Dim favtemp As String
-        Dim tsai As Integer
-        Dim num_val As Integer
-        Dim num_val2 As Integer
-        qv_a = 0
+        Dim servers_removed As Integer
+        Dim server_map As String
+        Dim column As Integer
+        Dim max_players As Integer
+        Dim num_players As Integer
+        servers_removed = 0
         maps_l = ""
         maps_o = ""
 
@@ -77,17 +77,17 @@ Partial Public Class Form1
                                                                 End If
 
                                                                 ' If the server didn't need to go, first figure out if maps is appropriate
-                                                                favtemp = i.SubItems(16).Text
-                                                                favtemp = StrConv(favtemp.Replace(" ", "_"), VbStrConv.Lowercase)              ' Server maps
+                                                                server_map = i.SubItems(16).Text
+                                                                server_map = StrConv(server_map.Replace(" ", "_"), VbStrConv.Lowercase)              ' Server maps
                                                                 Select Case f_maps.Text                                                         ' We need to check now if map is appropriate, this if statement is decided by the map setting in the filters
                                                                     Case "Likes Only"                                                           ' We need to see if the server map is in the liked maps list
-                                                                        If InStr(maps_l, favtemp) > 0 Then
+                                                                        If InStr(maps_l, server_map) > 0 Then
                                                                             ' We keep the server, so nothing.
                                                                         Else
                                                                             GoTo servergone
                                                                         End If
                                                                     Case "No Dislikes"
-                                                                        If InStr(maps_l & maps_o, favtemp) > 0 Then                             ' We need to see if the server map is in the liked or disliked maps list
+                                                                        If InStr(maps_l & maps_o, server_map) > 0 Then                          ' We need to see if the server map is in the liked or disliked maps list
                                                                             ' We keep the server, so nothing. 
                                                                         Else
                                                                             GoTo servergone
@@ -95,7 +95,7 @@ Partial Public Class Form1
                                                                     Case "All"
                                                                         ' We keep the server, so nothing.
                                                                     Case Else
-                                                                        If favtemp = StrConv(f_maps.Text.Replace(" ", "_"), VbStrConv.Lowercase) Then
+                                                                        If server_map = StrConv(f_maps.Text.Replace(" ", "_"), VbStrConv.Lowercase) Then
                                                                             ' We keep the server, so nothing.
                                                                         Else
                                                                             GoTo servergone
@@ -110,14 +110,14 @@ Partial Public Class Form1
                                                                             ' Now filter by the minimum/max players and free spots. This is trickier as it involves using maths to interpret what's in the player count subitem and then figuring out if a server with that many players and free spots should be allowed to stay in the list
 
 
-                                                                            num_val2 = CInt(Strings.Left(i.SubItems(17).Text, (InStr(i.SubItems(17).Text, "/") - 1)))                          ' Convert player count subitem into a number
-                                                                            num_val = CInt(Strings.Right(i.SubItems(17).Text, Len(i.SubItems(17).Text) - (InStr(i.SubItems(17).Text, "/"))))
+                                                                            num_players = CInt(Strings.Left(i.SubItems(17).Text, (InStr(i.SubItems(17).Text, "/") - 1)))                          ' Convert player count subitem into a number
+                                                                            max_players = CInt(Strings.Right(i.SubItems(17).Text, Len(i.SubItems(17).Text) - (InStr(i.SubItems(17).Text, "/"))))
                                                                             If (o_players.Text <> "t" Or CInt(n_players.Text) + 1 <= CInt(Strings.Left(i.SubItems(17).Text, InStr(i.SubItems(17).Text, "/") - 1))) Then
                                                                                 If (o_players.Text <> "c" Or CInt(n_players.Text) > CInt(Strings.Left(i.SubItems(17).Text, InStr(i.SubItems(17).Text, "/") - 1))) Then
                                                                                     If (o_maxplayers.Text <> "t" Or CInt(n_maxplayers.Text) + 1 <= CInt(Strings.Right(i.SubItems(17).Text, Len(i.SubItems(17).Text) - (InStr(i.SubItems(17).Text, "/"))))) Then
                                                                                         If (o_maxplayers.Text <> "c" Or CInt(n_maxplayers.Text) > CInt(Strings.Right(i.SubItems(17).Text, Len(i.SubItems(17).Text) - (InStr(i.SubItems(17).Text, "/"))))) Then
-                                                                                            If (o_freespots.Text <> "c" Or num_val - num_val2 <= CInt(n_freespots.Text)) Then
-                                                                                                If (o_freespots.Text <> "t" Or num_val - num_val2 > CInt(n_freespots.Text)) Then
+                                                                                            If (o_freespots.Text <> "c" Or max_players - num_players <= CInt(n_freespots.Text)) Then
+                                                                                                If (o_freespots.Text <> "t" Or max_players - num_players > CInt(n_freespots.Text)) Then
 
                                                                                                     ' THE SERVER HAS PASSED ALL THE FILTERS
                                                                                                     Continue For                                                    ' Server has passed all filters, so do not remove it from the listview. This was easier than re-writing all the 'if's
@@ -147,22 +147,22 @@ Partial Public Class Form1
                 End If
 
 servergone:                                                                                    ' Server has not passed all the filters, so delete it from the listview
-                tsai = 0                                                                       ' Used in the array loop as a counter to decide the current column we're working on
-                qv_a += 1                                                                      ' Count number of servers removed
+                column = 0                                                                     ' Used in the array loop as a counter to decide the current column we're working on
+                servers_removed += 1                                                           ' Count number of servers removed
 
                 filtered_servers_array_count += 1                                              ' Increase filtered servers array
-                filtered_servers_array(filtered_servers_array_count, tsai) = i.Text            ' Add first subitem
-                tsai += 1                                                                      ' Counts column number
-                Do Until tsai = 20                                                             ' Add remaining subitems
-                    filtered_servers_array(filtered_servers_array_count, tsai) = i.SubItems(tsai).Text
-                    tsai += 1
+                filtered_servers_array(filtered_servers_array_count, column) = i.Text          ' Add first subitem
+                column += 1                                                                    ' Counts column number
+                Do Until column = 20                                                           ' Add remaining subitems
+                    filtered_servers_array(filtered_servers_array_count, column) = i.SubItems(column).Text
+                    column += 1
                 Loop
 
                 i.Remove()
             End If
         Next                                                                                   ' Next server
 
-        If qv_a > 0 Then
+        If servers_removed > 0 Then
             filtered_servers_array_count += 1
             filtered_servers_array(filtered_servers_array_count, 0) = "eosmarker"
             undo_filters.Enabled = True                                                   ' The ability to undo the operation is made available
@@ -180,17 +180,17 @@ servergone:                                                                     
     End Sub
 
     Public Sub ResetFilters()
-        Dim x As String
-        Dim item_x As ListViewItem
-        Dim pi As Integer
+        Dim item_text As String
+        Dim restored_item As ListViewItem
+        Dim column As Integer
 
         listview1.BeginUpdate()
 
         scanning_status.Text = "Clearing All Filters - Please Wait"
 
         'Take the first server in the array from the last filter and replace it with an empty string
-        For pi = 0 To 20
-            filtered_servers_array(filtered_servers_array_count, pi) = ""
+        For column = 0 To 20
+            filtered_servers_array(filtered_servers_array_count, column) = ""
         Next
 
         'Go back to the previous filter
@@ -199,25 +199,25 @@ servergone:                                                                     
         'Loop until there are not any servers left in the filtered servers array
         Do While filtered_servers_array_count > 0
 
-            pi = 0                                                                      'Reset counter
-            x = CType(filtered_servers_array(filtered_servers_array_count, pi), String) 'Get and store server IP as string
-            item_x = New ListViewItem(x, 0)                                             'Make a new listviewitem out of it
-            pi += 1                                                                     'Get next column in subitem
+            column = 0                                                                  'Reset counter
+            item_text = filtered_servers_array(filtered_servers_array_count, column)    'Get and store server IP as string
+            restored_item = New ListViewItem(item_text, 0)                              'Make a new listviewitem out of it
+            column += 1                                                                 'Get next column in subitem
 
             'Loop through the rest of the subitems, adding to the listviewitem until there are no subitems left
-            Do Until pi = 20
-                item_x.SubItems.Add(filtered_servers_array(filtered_servers_array_count, pi))
-                filtered_servers_array(filtered_servers_array_count, pi) = ""
-                pi += 1
+            Do Until column = 20
+                restored_item.SubItems.Add(filtered_servers_array(filtered_servers_array_count, column))
+                filtered_servers_array(filtered_servers_array_count, column) = ""
+                column += 1
             Loop
 
             'Add the server
-            If x <> "eosmarker" Then
+            If item_text <> "eosmarker" Then
 
                 ' Server is in the favourites file
-                If Array.IndexOf(favs_array, item_x.SubItems.Item(3).Text & ":" & item_x.SubItems.Item(1).Text) >= 0 Then item_x.ForeColor = Color.Green
+                If Array.IndexOf(favs_array, restored_item.SubItems.Item(3).Text & ":" & restored_item.SubItems.Item(1).Text) >= 0 Then restored_item.ForeColor = Color.Green
 
-                listview1.Items.AddRange(New ListViewItem() {item_x})
+                listview1.Items.AddRange(New ListViewItem() {restored_item})
 
             End If
 
@@ -249,37 +249,37 @@ servergone:                                                                     
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frog As ListViewItem
-        frog.SubItems.Add("")
+        Dim new_item As ListViewItem
+        new_item.SubItems.Add("")
         listview1.Items.Add("")
-        frog.ImageIndex = 6
+        new_item.ImageIndex = 6
     End Sub
 
     Private Sub mo_b_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mo_b.Click
 
         'Sub saves map options to options file
 
-        Dim bowl As IO.StreamWriter
-        bowl = File.CreateText(application_path & "options.txt")
-        bowl.WriteLine("Battlefield Browser System File - Do Not Edit")
+        Dim options_writer As IO.StreamWriter
+        options_writer = File.CreateText(application_path & "options.txt")
+        options_writer.WriteLine("Battlefield Browser System File - Do Not Edit")
         If custom_launch_paramaters.Text <> "" Then
-            bowl.WriteLine(custom_launch_paramaters.Text)
+            options_writer.WriteLine(custom_launch_paramaters.Text)
         Else
-            bowl.WriteLine("")
+            options_writer.WriteLine("")
         End If
-        bowl.WriteLine(dp_c.Text)
-        bowl.WriteLine(do_c.Text)
-        bowl.WriteLine(dv_c.Text)
-        bowl.WriteLine(fp_c.Text)
-        bowl.WriteLine(goa_c.Text)
-        bowl.WriteLine(kd_c.Text)
-        bowl.WriteLine(mc_c.Text)
-        bowl.WriteLine(ocs_c.Text)
-        bowl.WriteLine(sp_c.Text)
-        bowl.WriteLine(ss_c.Text)
-        bowl.WriteLine(sak_c.Text)
-        bowl.WriteLine(zw_c.Text)
-        bowl.Close()
+        options_writer.WriteLine(dp_c.Text)
+        options_writer.WriteLine(do_c.Text)
+        options_writer.WriteLine(dv_c.Text)
+        options_writer.WriteLine(fp_c.Text)
+        options_writer.WriteLine(goa_c.Text)
+        options_writer.WriteLine(kd_c.Text)
+        options_writer.WriteLine(mc_c.Text)
+        options_writer.WriteLine(ocs_c.Text)
+        options_writer.WriteLine(sp_c.Text)
+        options_writer.WriteLine(ss_c.Text)
+        options_writer.WriteLine(sak_c.Text)
+        options_writer.WriteLine(zw_c.Text)
+        options_writer.Close()
 
         mo_b.Image = shared_images.Images(1)
         mo_o.Image = shared_images.Images(0)

@@ -11,8 +11,7 @@ Partial Public Class Form1
         Dim buddy_item As ListViewItem
         ' An empty name is ignored; the same name can be added more than once.
         If buddy_name.Text <> "" Then
-            Dim check_name As String = buddy_name.Text
-            buddy_item = New ListViewItem(check_name, 0)
+            buddy_item = New ListViewItem(buddy_name.Text, 0)
             buds_listview.Items.Add(buddy_item)
         End If
 

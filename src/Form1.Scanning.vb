@@ -93,7 +93,7 @@ Partial Public Class Form1
         If listview1.SelectedItems.Count = 0 Then
             Dim infobox As New infobox
             infobox.info_message.Text = "No Servers Selected"
-            Dim infobox_show As String = infobox.ShowDialog
+            infobox.ShowDialog()
             infobox.Dispose()
             Exit Sub
         End If
@@ -140,14 +140,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub write_favs()
         favs_array_string = ""
-        Dim fielder As StreamWriter = File.CreateText(application_path & "favs.txt")
+        Dim favs_writer As StreamWriter = File.CreateText(application_path & "favs.txt")
         For Each favourite As String In favs_array
             If favourite <> "" Then
-                fielder.WriteLine(favourite)
+                favs_writer.WriteLine(favourite)
                 favs_array_string = favs_array_string & favourite
             End If
         Next
-        fielder.Close()
+        favs_writer.Close()
     End Sub
 
     ''' <summary>

@@ -7,21 +7,18 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'My variables
-
     Private Sub server_info_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles server_info.Click
         Dim server_selected As ListView.SelectedListViewItemCollection = listview1.SelectedItems
         If server_selected.Count = 0 Then
             Dim infobox As New infobox
             infobox.info_message.Text = "No Server Selected"
-            Dim buttonpressed As String = infobox.ShowDialog()
+            infobox.ShowDialog()
         ElseIf server_selected.Count > 1 Then
             Dim infobox As New infobox
             infobox.info_message.Text = "Multiple Servers Selected"
-            Dim buttonpressed As String = infobox.ShowDialog()
+            infobox.ShowDialog()
         Else
             Dim myitem As ListViewItem = server_selected.Item(0)
-            Dim myencoder As UnicodeEncoding = New UnicodeEncoding()
             bByte(0) = &H5C 'First 8 byte of the challenge message are constant
             bByte(1) = &H73
             bByte(2) = &H74
@@ -30,7 +27,6 @@ Partial Public Class Form1
             bByte(5) = &H75
             bByte(6) = &H73
             bByte(7) = &H5C
-            Dim server_port As Integer = 2
             Dim port As Integer = CInt(myitem.SubItems(1).Text)
             Dim pServer As IPAddress = Parse(myitem.SubItems(3).Text)
             Dim epsServer As IPEndPoint

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class bb_messagebox
 
-    Private Sub Quicklaunch_Found_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub bb_messagebox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub Join_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Join.Click
