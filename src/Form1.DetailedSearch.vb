@@ -255,17 +255,16 @@ found_match:
                                         msg_box.server_found_message.Text = "server Match found!"
                                         msg_box.server_found_text.Text = "Server: " & server_name & vbLf & "Ping: " & (CDbl(ping_time) * server_check_interval)
                                         msg_box.return_string.Text = server_info
-                                        ' ShowDialog returns a DialogResult; 6 is Yes and 2 is
-                                        ' Cancel. Both set stop_selected, which ends every
-                                        ' thread's loop at its next check.
+                                        ' Yes and Cancel both set stop_selected, which ends
+                                        ' every thread's loop at its next check.
                                         Dim JoinSelected As String = CInt(msg_box.ShowDialog)
-                                        If (CDbl(JoinSelected) = 6) Then
+                                        If (CDbl(JoinSelected) = DialogResult.Yes) Then
                                             stop_selected = True
                                             array_of_servers_count = 0
                                             listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                                             MsgBox("Launch")
                                         End If
-                                        If (CDbl(JoinSelected) = 2) Then
+                                        If (CDbl(JoinSelected) = DialogResult.Cancel) Then
                                             stop_selected = True
                                             array_of_servers_count = 0
                                             listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))

@@ -22,8 +22,7 @@ Partial Public Class Form1
 
         add_manually_ret = add_manually.ShowDialog()
 
-        ' ShowDialog returns a DialogResult, and 2 is Cancel.
-        If CDbl(add_manually_ret) = 2 Then
+        If CDbl(add_manually_ret) = DialogResult.Cancel Then
             Exit Sub
         End If
         address = add_manually.manually_add_entry.Text
@@ -272,8 +271,8 @@ Partial Public Class Form1
 
             enter_password_ret = enter_password.ShowDialog()
 
-            ' DialogResult 1 is OK; any other result cancels the launch.
-            If CDbl(enter_password_ret) = 1 Then
+            ' Any result other than OK cancels the launch.
+            If CDbl(enter_password_ret) = DialogResult.OK Then
 
                 password = enter_password.password_entered.Text
                 enter_password.Dispose()
@@ -830,16 +829,16 @@ Partial Public Class Form1
 
                     msg_box_ret = msg_box.ShowDialog
 
-                    ' DialogResult 6 is Yes and 2 is Cancel. Either sets stop_selected, which ends
-                    ' every worker at its next loop check.
-                    If msg_box_ret = 6 Then
+                    ' Yes and Cancel both set stop_selected, which ends every worker at its next
+                    ' loop check.
+                    If msg_box_ret = DialogResult.Yes Then
                         stop_selected = True
                         array_of_servers_count = 0
                         listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))
                         MsgBox("Launch")
                     End If
 
-                    If msg_box_ret = 2 Then
+                    If msg_box_ret = DialogResult.Cancel Then
                         stop_selected = True
                         array_of_servers_count = 0
                         listview1.BeginInvoke(New MethodInvoker(Sub() scanning_status.Text = "Idle"))

@@ -98,7 +98,7 @@ escape:
 
     End Sub
 
-    Private Sub favs_listview_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listview1.SelectedIndexChanged
+    Private Sub listview1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listview1.SelectedIndexChanged
 
     End Sub
 

@@ -245,7 +245,7 @@ Partial Public Class Form1
                     serverinfo.map_preview_pic.Image = map_previews.Images(35)
                 End Select
                 Dim buttonpressed As String = serverinfo.ShowDialog()
-                If buttonpressed = "6" Then
+                If buttonpressed = DialogResult.Yes Then
                     If GetInfo("numplayers", si_info) = GetInfo("maxplayers", si_info) Then
                         procedure_running = "br"
                         BusyRedial = New Thread(AddressOf BusyRedialSub)

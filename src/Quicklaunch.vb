@@ -216,12 +216,11 @@ Public Class Quicklaunch
                                     Dim confirmation As String
                                     new_message = New bb_messagebox
                                     confirmation = new_message.ShowDialog
-                                    ' 6 and 2 are DialogResult Yes and Cancel. Any other answer keeps
-                                    ' scanning.
-                                    If CDbl(confirmation) = 6 Then
+                                    ' Any answer other than Yes or Cancel keeps scanning.
+                                    If CDbl(confirmation) = DialogResult.Yes Then
                                         MsgBox("Launch")
                                         GoTo reset_scanner
-                                    ElseIf CDbl(confirmation) = 2 Then
+                                    ElseIf CDbl(confirmation) = DialogResult.Cancel Then
                                         GoTo reset_scanner
                                     End If
                                 End If
