@@ -659,7 +659,7 @@ Partial Public Class Form1
 
     Public Sub ScanForPlayersThread()
         Dim ip As String
-        Dim ip_port As String
+        Dim server_port As String
         Dim ip_address As System.Net.IPAddress
         Dim receivedByte As Byte()
         Dim server_end_point As System.Net.IPEndPoint
@@ -699,16 +699,16 @@ Partial Public Class Form1
 
 
             Try
-                Dim server_ip As String
-                server_ip = full_search_server_array(server_count_number)
+                Dim server_ip_port As String
+                server_ip_port = full_search_server_array(server_count_number)
                 ' For a 12-character entry with the colon at position 8, the port is the last 4
                 ' characters and the host the first 7. Entries without a colon, including the
                 ' Nothing slots, make Left throw on a negative length, and a bad port or address
                 ' makes its conversion throw; the Catch skips them.
-                ip_port = Microsoft.VisualBasic.Right(server_ip, Len(server_ip) - InStr(server_ip, ":"))
-                ip = Microsoft.VisualBasic.Left(server_ip, (InStr(server_ip, ":") - 1))
+                server_port = Microsoft.VisualBasic.Right(server_ip_port, Len(server_ip_port) - InStr(server_ip_port, ":"))
+                ip = Microsoft.VisualBasic.Left(server_ip_port, (InStr(server_ip_port, ":") - 1))
 
-                port = ip_port
+                port = server_port
 
                 ip_address = IPAddress.Parse(ip)
             Catch
